@@ -1,0 +1,6 @@
+Namespace SAM
+Partial Class MainView
+    Inherits System.Windows.Forms.Form
+
+End Class
+End Namespace

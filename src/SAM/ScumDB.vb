@@ -1,0 +1,4 @@
+Namespace SAM
+Partial Class ScumDB
+End Class
+End Namespace
