@@ -204,7 +204,7 @@ Partial Public Class MainView
     Private Sub LoadLocationContent()
         ' This shows the stored coordinates already prefixed with the teleport command, ready to
         ' copy.
-        tbCurrentCoord.Text() = ScumController.cmd.Teleport() & LocationsCtrl.GetLocationContent(cmbLocations.Text())
+        tbCurrentCoord.Text() = ScumController.cmd.Teleport & LocationsCtrl.GetLocationContent(cmbLocations.Text())
         tbLocationName.Text() = cmbLocations.Text()
 
         ' Teleport and delete are available only while a location is selected.
@@ -322,7 +322,7 @@ Partial Public Class MainView
             Return
         End If
 
-        Scum.Send(ScumController.cmd.GlobalMessage() & Tools.GetServerRestartWarning(), False, True)
+        Scum.Send(ScumController.cmd.GlobalMessage & Tools.GetServerRestartWarning(), False, True)
 
     End Sub
 
@@ -852,9 +852,9 @@ Partial Public Class MainView
         If isReloged Then Return
 
         If chbShowFlagInfos.Checked Then
-            Scum.Send(ScumController.cmd.SetShowFlagInfo(), False, True)
+            Scum.Send(ScumController.cmd.SetShowFlagInfo, False, True)
         Else
-            Scum.Send(ScumController.cmd.UnSetShowFlagLocations(), False, True)
+            Scum.Send(ScumController.cmd.UnSetShowFlagLocations, False, True)
         End If
 
     End Sub
@@ -865,12 +865,12 @@ Partial Public Class MainView
 
         ' Checked is True for both the Checked and Indeterminate states.
         If chbShowPlayerInfos.Checked Then
-            Scum.Send(ScumController.cmd.SetShowPlayerInfos(), False, True)
+            Scum.Send(ScumController.cmd.SetShowPlayerInfos, False, True)
         Else
 
             If chbShowPlayerInfos.CheckState = CheckState.Unchecked Then
                 chbShowPlayerInfos.Checked = False
-                Scum.Send(ScumController.cmd.UnSetShowPlayerLocations(), False, True)
+                Scum.Send(ScumController.cmd.UnSetShowPlayerLocations, False, True)
             End If
 
         End If

@@ -9,8 +9,6 @@ Namespace SAM
 Partial Public Class MainView
     Inherits System.Windows.Forms.Form
 
-    Private Const HTCLIENT As Int32 = &H1
-    Private Const HTCAPTION As Int32 = &H2
 
     ''' <summary>
     ''' Turns a hit on the client area into a caption hit, so the whole form can be dragged like a
@@ -31,9 +29,9 @@ Partial Public Class MainView
             Case "de"
                 Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo("de-DE")
             Case "en"
-                Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo("en-EN")
+                Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo("en")
             Case Else
-                Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo("en-EN")
+                Thread.CurrentThread.CurrentUICulture = New System.Globalization.CultureInfo("en")
         End Select
 
         InitializeComponent()
@@ -463,7 +461,7 @@ Partial Public Class MainView
 
         tbCurrentCommand.Text = ""
         For Each vCommand In CommandsCtrl.List
-            lsbCommands.Items.Add(vCommand.d)
+            lsbCommands.Items.Add(vCommand.Command)
         Next
         ' Sorting is switched on after filling, so the list shows alphabetically regardless of
         ' storage order.
@@ -494,12 +492,12 @@ Partial Public Class MainView
             ' Commands whose lowercased base starts with the spawn prefix go through the package
             ' controller. All others are sent as plain commands.
             If Command.CommandBase.ToLower.StartsWith(ScumController.cmd.SpawnGeneralPrefix) Then
-                PackagesCtrl.SpawnItemFromPackage(Command.d)
+                PackagesCtrl.SpawnItemFromPackage(Command.Command)
             Else
-                CommandsCtrl.SendCommand(Command.d)
+                CommandsCtrl.SendCommand(Command.Command)
             End If
         Else
-            Tools.SendMsg($"{Tools.GetStr("InvalidCommand")}{Environment.NewLine}{Command.d}")
+            Tools.SendMsg($"{Tools.GetStr("InvalidCommand")}{Environment.NewLine}{Command.Command}")
         End If
     End Sub
 

@@ -40,6 +40,13 @@ Namespace My.Resources
             End Set
         End Property
         
+        Friend ReadOnly Property sam_png() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("sam_png", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
         Friend ReadOnly Property SAM_22x22() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("SAM_22x22", resourceCulture)

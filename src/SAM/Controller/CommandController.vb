@@ -61,7 +61,7 @@ Namespace SAM.Controller
             ' A command whose ID already exists is rejected with a message, and nothing is
             ' written.
             For Each cmd As Command In List
-                If cmd.ID = tmpCommand.ID Then
+                If cmd.CommandBase = tmpCommand.CommandBase Then
                     Tools.SendMsg(Tools.GetStr("CommandExists"))
                     Exit Sub
                 End If
@@ -96,7 +96,7 @@ Namespace SAM.Controller
             Dim _removed As Boolean = False
 
             For Each cmd As Command In Me.List
-                If cmd.ID = value Then
+                If cmd.CommandBase = value Then
                     Me.List.Remove(cmd)
                     _removed = True
                     ' Leaving the loop right after Remove keeps the For Each from continuing over

@@ -67,9 +67,9 @@ Public Class EcoSystemView
             Case "de"
                 Thread.CurrentThread.CurrentUICulture = New CultureInfo("de-DE")
             Case "en"
-                Thread.CurrentThread.CurrentUICulture = New CultureInfo("en-EN")
+                Thread.CurrentThread.CurrentUICulture = New CultureInfo("en")
             Case Else
-                Thread.CurrentThread.CurrentUICulture = New CultureInfo("en-EN")
+                Thread.CurrentThread.CurrentUICulture = New CultureInfo("en")
         End Select
 
 

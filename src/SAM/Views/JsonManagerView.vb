@@ -71,11 +71,11 @@ Public Class JsonManagerView
 
             Case "en"
 
-                Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("en-EN")
+                Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("en")
 
             Case Else
 
-                Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("en-EN")
+                Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("en")
 
         End Select
 
