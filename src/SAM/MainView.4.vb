@@ -61,7 +61,6 @@ Partial Public Class MainView
         MainViewController.ActivateMe(Me)
     End Sub
 
-#If ECONOMY_MANAGER Then
     Private Sub tsmiEconomyManager_Click(sender As Object, e As EventArgs) _
         Handles tsmiEconomyManager.Click
         ' The flag stops a second economy window from opening while the main window is hidden.
@@ -72,7 +71,6 @@ Partial Public Class MainView
             EcoFormIsRuning = True
         End If
     End Sub
-#End If
 
     Private Sub tsmiLFV_Click(sender As Object, e As EventArgs) Handles tsmiLFV.Click
         If Not LogViewerFormIsRuning Then
