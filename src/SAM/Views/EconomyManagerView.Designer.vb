@@ -376,6 +376,7 @@ Partial Class EconomyManagerView
         'MainEcoItems
         '
         Me.MainEcoItems.AllowUserToAddRows = False
+        Me.MainEcoItems.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.MainEcoItems.BackgroundColor = System.Drawing.Color.Wheat
         Me.MainEcoItems.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.MainTagIDColumn, Me.TraderIDColumn})
         Me.MainEcoItems.DataSource = Me.bsScumDB
@@ -387,6 +388,7 @@ Partial Class EconomyManagerView
         'UserEcoItems
         '
         Me.UserEcoItems.AllowUserToAddRows = False
+        Me.UserEcoItems.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.DisplayedCells
         Me.UserEcoItems.BackgroundColor = System.Drawing.Color.Wheat
         Me.UserEcoItems.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.UserMainTagIDColumn, Me.UserTraderIDColumn})
         Me.UserEcoItems.DataSource = Me.bsUserDB
@@ -397,38 +399,38 @@ Partial Class EconomyManagerView
         'MainTagIDColumn
         '
         Me.MainTagIDColumn.DataPropertyName = "MainTagID"
-        Me.MainTagIDColumn.DataSource = Me.ScumDB
-        Me.MainTagIDColumn.DisplayMember = "SAM_MainTags.MainTag"
+        Me.MainTagIDColumn.DataSource = Me.ScumDB.SAM_MainTags
+        Me.MainTagIDColumn.DisplayMember = "MainTag"
         resources.ApplyResources(Me.MainTagIDColumn, "MainTagIDColumn")
         Me.MainTagIDColumn.Name = "MainTagIDColumn"
-        Me.MainTagIDColumn.ValueMember = "SAM_MainTags.ID"
+        Me.MainTagIDColumn.ValueMember = "ID"
         '
         'TraderIDColumn
         '
         Me.TraderIDColumn.DataPropertyName = "TraderID"
-        Me.TraderIDColumn.DataSource = Me.ScumDB
-        Me.TraderIDColumn.DisplayMember = "SAM_Traders.TraderType"
+        Me.TraderIDColumn.DataSource = Me.ScumDB.SAM_Traders
+        Me.TraderIDColumn.DisplayMember = "TraderType"
         resources.ApplyResources(Me.TraderIDColumn, "TraderIDColumn")
         Me.TraderIDColumn.Name = "TraderIDColumn"
-        Me.TraderIDColumn.ValueMember = "SAM_Traders.ID"
+        Me.TraderIDColumn.ValueMember = "ID"
         '
         'UserMainTagIDColumn
         '
         Me.UserMainTagIDColumn.DataPropertyName = "MainTagID"
-        Me.UserMainTagIDColumn.DataSource = Me.UserDB
-        Me.UserMainTagIDColumn.DisplayMember = "SAM_MainTags.MainTag"
+        Me.UserMainTagIDColumn.DataSource = Me.UserDB.SAM_MainTags
+        Me.UserMainTagIDColumn.DisplayMember = "MainTag"
         resources.ApplyResources(Me.UserMainTagIDColumn, "UserMainTagIDColumn")
         Me.UserMainTagIDColumn.Name = "UserMainTagIDColumn"
-        Me.UserMainTagIDColumn.ValueMember = "SAM_MainTags.ID"
+        Me.UserMainTagIDColumn.ValueMember = "ID"
         '
         'UserTraderIDColumn
         '
         Me.UserTraderIDColumn.DataPropertyName = "TraderID"
-        Me.UserTraderIDColumn.DataSource = Me.UserDB
-        Me.UserTraderIDColumn.DisplayMember = "SAM_Traders.TraderType"
+        Me.UserTraderIDColumn.DataSource = Me.UserDB.SAM_Traders
+        Me.UserTraderIDColumn.DisplayMember = "TraderType"
         resources.ApplyResources(Me.UserTraderIDColumn, "UserTraderIDColumn")
         Me.UserTraderIDColumn.Name = "UserTraderIDColumn"
-        Me.UserTraderIDColumn.ValueMember = "SAM_Traders.ID"
+        Me.UserTraderIDColumn.ValueMember = "ID"
         '
         'EconomyManagerView
         '

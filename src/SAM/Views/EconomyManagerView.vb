@@ -61,6 +61,12 @@ Public Class EconomyManagerView
         LoadUserLists()
         FormIsLoading = False
 
+        ' The grids make their columns from the tables; as in EcoSystemView, a column's text is
+        ' the string of its name.
+        For Each Column In MainEcoItems.Columns.Cast(Of DataGridViewColumn).Concat(UserEcoItems.Columns.Cast(Of DataGridViewColumn))
+            Column.HeaderText = If(Tools.GetStr(Column.Name), Column.HeaderText)
+        Next
+
         If My.Settings.EcoManagerX <> 0 And My.Settings.EcoManagerY <> 0 Then
             Left = My.Settings.EcoManagerX
             Top = My.Settings.EcoManagerY
@@ -82,11 +88,13 @@ Public Class EconomyManagerView
     End Sub
 
     ''' <summary>
-    ''' A bound combo box selects its first entry when its list fills, so both are cleared here; an
-    ''' empty text leaves their clause out of the filter.
+    ''' A bound combo box selects an entry when its list fills or moves back to one when first set to
+    ''' -1, so both are set to -1 twice; an empty text leaves their clause out of the filter.
     ''' </summary>
     Private Sub ClearFilters() Handles btClear.Click
         cmbMainTag.SelectedIndex = -1
+        cmbMainTag.SelectedIndex = -1
+        cmbTrader.SelectedIndex = -1
         cmbTrader.SelectedIndex = -1
         cmbCanPurchased.SelectedIndex = -1
         tbItemName.Text = ""
