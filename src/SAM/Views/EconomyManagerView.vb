@@ -52,12 +52,12 @@ Public Class EconomyManagerView
             ScumDB.ReadXml(String.Format("{0}{1}.xml", sXMLPath, ScumDB.SAM_MainTags.TableName))
             ScumDB.ReadXml(String.Format("{0}{1}.xml", sXMLPath, ScumDB.SAM_Traders.TableName))
             ScumDB.ReadXml(String.Format("{0}{1}.xml", sXMLPath, ScumDB.SAM_Items.TableName))
+            LoadUserItemsDB()
         Catch ex As Exception
             Log.WriteLog(ex)
             Tools.SendMsg(Tools.GetStr("ErrorReadingMainDataBase"))
         End Try
         ClearFilters()
-        LoadUserItemsDB()
         LoadUserLists()
         FormIsLoading = False
 
