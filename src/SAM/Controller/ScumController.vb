@@ -244,7 +244,7 @@ Namespace SAM.Controller
             Public Shared ReadOnly SetShowPlayerNamesUn As String = "#shownameplates false "
 
             Public Shared ReadOnly Silence As String = "#silence "
-            Public Shared ReadOnly Unsilence As String = "#insilence "
+            Public Shared ReadOnly Unsilence As String = "#Unsilence "
 
             Public Shared ReadOnly ListSilencedPlayers As String = "#ListSilencedPlayers true "
             Public Shared ReadOnly Mute As String = "#mute "

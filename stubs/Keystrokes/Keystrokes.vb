@@ -1,0 +1,37 @@
+' Stand-ins for AppActivate (Microsoft.VisualBasic) and SendKeys (System.Windows.Forms), built into
+' SAM only where the build is not on Windows: under Mono those reach no other process's window. These
+' drive the X display through Debian's xdotool. In the global namespace, these names are found before
+' the imported ones, so the program's calls stay as they are.
+Public Module Keystrokes
+
+    ''' <summary>Gives the X keyboard focus to the window of the process with this ID.</summary>
+    Public Sub AppActivate(ProcessId As Integer)
+        Xdotool("windowfocus --sync " & Xdotool($"search --onlyvisible --pid {ProcessId}").Split(vbLf)(0))
+    End Sub
+
+    ''' <summary>Runs xdotool with Text as its input and returns its output; throws when it fails.</summary>
+    Friend Function Xdotool(Arguments As String, Optional Text As String = Nothing) As String
+        Using Run = Process.Start(New ProcessStartInfo("xdotool", Arguments) With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
+            Run.StandardInput.Write(Text)
+            Run.StandardInput.Close()
+            Dim Output = Run.StandardOutput.ReadToEnd()
+            Run.WaitForExit()
+            If Run.ExitCode <> 0 Then Throw New ArgumentException("xdotool " & Arguments)
+            Return Output
+        End Using
+    End Function
+End Module
+
+''' <summary>Sends the keys SAM uses ({ESCAPE}, {BACKSPACE}, {Enter}, ^a, ^v, else plain text) to the focused X window.</summary>
+Public Class SendKeys
+    Public Shared Sub Send(keys As String)
+        Select Case keys.ToUpper()
+            Case "{ESCAPE}" : Xdotool("key Escape")
+            Case "{BACKSPACE}" : Xdotool("key BackSpace")
+            Case "{ENTER}" : Xdotool("key Return")
+            Case "^A" : Xdotool("key ctrl+a")
+            Case "^V" : Xdotool("key ctrl+v")
+            Case Else : Xdotool("type --file -", keys)
+        End Select
+    End Sub
+End Class
