@@ -30,7 +30,12 @@ Public Class SendKeys
             Case "{BACKSPACE}" : Xdotool("key BackSpace")
             Case "{ENTER}" : Xdotool("key Return")
             Case "^A" : Xdotool("key ctrl+a")
-            Case "^V" : Xdotool("key ctrl+v")
+            Case "^V"
+                ' Under X the copied text stays with SAM, which hands it over while it handles its messages.
+                Application.DoEvents()
+                Xdotool("key ctrl+v")
+                Dim Until = Now.AddMilliseconds(500)
+                Do : Application.DoEvents() : Loop Until Now > Until
             Case Else : Xdotool("type --file -", keys)
         End Select
     End Sub

@@ -6,7 +6,7 @@
 ' the columns). Nothing else of the game is rebuilt.
 Module ScumClient
     Private ReadOnly Shown As New ListBox With {.Dock = DockStyle.Fill}
-    Private ReadOnly Chat As New TextBox With {.Dock = DockStyle.Bottom}
+    Private ReadOnly Chat As New TextBox With {.Dock = DockStyle.Bottom, .ShortcutsEnabled = False}
     Private DataFolder, LogFile As String
     Private Const FlagsPerPage = 5
 
@@ -37,6 +37,8 @@ Module ScumClient
         Select Case e.KeyData
             Case Keys.Control Or Keys.A
                 Chat.SelectAll()
+            Case Keys.Control Or Keys.V
+                Chat.SelectedText = Clipboard.GetText()
             Case Keys.Escape
                 Chat.Clear()
             Case Keys.Enter

@@ -11,7 +11,7 @@ Public Class Flags
             For i As Integer = 1 To array.GetUpperBound(0)
                 If array(i).Contains("Page ") Then
                     If FlagInfoList.Split(Convert.ToChar(Keys.LineFeed)).GetUpperBound(0) > 1 Then
-                        array(i) = FlagInfoList.Split(Convert.ToChar(Keys.LineFeed))(1)
+                        array(i) = array(i).Split({"Page "}, StringSplitOptions.None)(0)
                     Else
                         array(i) = ""
                     End If
