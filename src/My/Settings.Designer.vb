@@ -379,5 +379,27 @@ Namespace My
             End Set
         End Property
 
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("https://api.battlemetrics.com/")>
+        Public Property BattleMetricsUrl() As String
+            Get
+                Return CType(Me("BattleMetricsUrl"), String)
+            End Get
+            Set
+                Me("BattleMetricsUrl") = Value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("https://elvefen.example/SAM/")>
+        Public Property UpdateUrl() As String
+            Get
+                Return CType(Me("UpdateUrl"), String)
+            End Get
+            Set
+                Me("UpdateUrl") = Value
+            End Set
+        End Property
+
     End Class
 End Namespace

@@ -613,7 +613,7 @@ Partial Public Class MainView
     End Sub
 
     Private Sub tsmiCheckForUpdate_Click(sender As Object, e As EventArgs) Handles tsmiCheckForUpdate.Click
-        Config.CheckUpdate()
+        Config.CheckUpdate(True)
     End Sub
 
     Private Sub tsmiChangelog_Click(sender As Object, e As EventArgs) Handles tsmiChangelog.Click

@@ -246,15 +246,15 @@ Public Class AppConfig
         End If
     End Sub
 
-    Public Sub CheckUpdate()
-        If isUpdateAvailable Then
+    Public Sub CheckUpdate(Optional ShowMessage As Boolean = False)
+        If CheckNewProgramVersion(ShowMessage) Then
             If Tools.AskUser(Tools.GetStr("UpdateExist")) Then StartUpdate()
         End If
     End Sub
 
     Public Function CheckNewProgramVersion(Optional ShowMessage As Boolean = True) As Boolean
         Try
-            Dim Request As Net.WebRequest = Net.HttpWebRequest.Create("https://elvefen.example/SAM/version.txt")
+            Dim Request As Net.WebRequest = Net.HttpWebRequest.Create(My.Settings.UpdateUrl & "version.txt")
             Request.Method = "GET"
             Dim TmpFilePath As String = Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData) & "\temp\version.txt"
             Using response As Net.WebResponse = Request.GetResponse
@@ -294,7 +294,7 @@ Public Class AppConfig
 
     Public Sub StartUpdate()
         Try
-            Dim Request As Net.WebRequest = Net.WebRequest.Create("https://elvefen.example/SAM/Setup_ScumAdminManager.exe")
+            Dim Request As Net.WebRequest = Net.WebRequest.Create(My.Settings.UpdateUrl & "Setup_ScumAdminManager.exe")
             Request.Method = "GET"
             Dim TmpFilePath As String = Environment.GetFolderPath(System.Environment.SpecialFolder.LocalApplicationData) & "\temp\Setup_ScumAdminManager.exe"
 

@@ -45,7 +45,7 @@ Public Class ScumServer
 
     Sub GetServerListByUserSearch(search_value As String)
         ' page[size]=100 caps one search at 100 servers.
-        Dim ReqPath As String = $"https://api.battlemetrics.com/servers?filter[game]=scum&page[size]=100&filter[search]={search_value}"
+        Dim ReqPath As String = $"{My.Settings.BattleMetricsUrl}servers?filter[game]=scum&page[size]=100&filter[search]={search_value}"
         Dim myToken As String = ""
         Dim wRq As HttpWebRequest = WebRequest.Create(ReqPath)
         wRq.Headers.Add("token", myToken)

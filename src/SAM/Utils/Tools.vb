@@ -226,7 +226,9 @@ Namespace SAM.Utils
 
         Public Shared Sub StartProcess(Value As String)
             Try
-                Process.Start(Value)
+                ' Mono looks up xdg-open for a document, folder or URL but never starts it, so it is
+                ' started here; the path's backslashes would be lost as escapes on its command line.
+                If Environment.OSVersion.Platform = PlatformID.Unix Then Process.Start("xdg-open", """" & Value.Replace("\", "/") & """") Else Process.Start(Value)
             Catch ex As Exception
                 Log.WriteLog(ex)
                 SendMsg(ex.Message & Environment.NewLine & Value)
