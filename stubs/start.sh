@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # Starts SAM here together with the stand-ins for the hosts this machine lacks (see README,
 # "Stand-ins for missing hosts"): the web stand-in stubs/WebHost (BattleMetrics API and update
-# server) on 127.0.0.1, the desktop shell and editor stand-ins of stubs/bin on PATH, Steam's registry
+# server) on 127.0.0.1, the desktop shell and editor stand-ins of stubs/shell on PATH, Steam's registry
 # value pointing at stubs/steam, the %LOCALAPPDATA%\temp folder, SAM's settings pointing at
 # 127.0.0.1, and the game client stand-in (stubs/start-scum.sh) if it is there. Stops them when SAM ends.
 # Usage: stubs/start.sh   (SAM_WEB_PORT, default 8470, is the web stand-in's port)
@@ -14,7 +14,7 @@ port="${SAM_WEB_PORT:-8470}"
 mono "$stubs/WebHost/bin/Debug/net48/WebHost.exe" "$port" "$stubs/WebHost/servers.json" "$stubs/update" &
 pids=$!
 trap 'kill $pids 2>/dev/null' EXIT
-export PATH="$stubs/bin:$PATH"
+export PATH="$stubs/shell:$PATH"
 
 # Steam: Mono keeps HKEY_CURRENT_USER in ~/.mono/registry, one values.xml per key.
 key="$HOME/.mono/registry/CurrentUser/software/valve/steam"
@@ -27,7 +27,10 @@ mkdir -p "${XDG_DATA_HOME:-$HOME/.local/share}/temp"
 # SAM's settings (JSON of My.Settings): the web hosts at 127.0.0.1.
 cfg="$HOME/AppData/Local/SAM/SAM_UserConfig.config"
 mkdir -p "${cfg%/*}"
-[ -s "$cfg" ] || echo '{"BattleMetricsUrl":"","UpdateUrl":""}' > "$cfg"
+# A first one holds every setting's default: under Mono, settings missing from it are saved empty.
+[ -s "$cfg" ] || awk -F'[<>"]' -v dir="${cfg%/*}" '/<Setting Name=/ { n = $3 }
+    /<Value Profile=/ { printf "%s\"%s\":\"%s\"", s ? "," : "{", n, n == "SettingPath" ? dir : $5; s = 1 }
+    END { print "}" }' "$root/src/My/Settings.settings" > "$cfg"
 for kv in "BattleMetricsUrl=http://127.0.0.1:$port/" "UpdateUrl=http://127.0.0.1:$port/SAM/"; do
     k="${kv%%=*}" v="${kv#*=}"
     if grep -q "\"$k\"" "$cfg"; then

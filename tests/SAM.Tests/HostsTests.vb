@@ -131,7 +131,7 @@ Public Class HostsTests
         Dim OpenerLog = Path.Combine(Path.GetTempPath(), "sam-hosts-opener.log")
         File.Delete(OpenerLog)
         Environment.SetEnvironmentVariable("SAM_OPENER_LOG", OpenerLog)
-        Environment.SetEnvironmentVariable("PATH", Path.Combine(Stubs, "bin") & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Environment.SetEnvironmentVariable("PATH", Path.Combine(Stubs, "shell") & ":" & Environment.GetEnvironmentVariable("PATH"))
         Dim Main = My.MyProject.Forms.MainView
         Main.Show()
         Dim Items = {Main.tsmiProgramFolder, Main.tsmiDonation, Main.Manualtsmi, Main.tsmiEditLinks}
