@@ -44,8 +44,11 @@ Public Class HostsTests
                                   Poll.Start()
                               End Sub
         Poll.Start()
-        job()
-        Poll.Stop()
+        Try
+            job()
+        Finally
+            Poll.Dispose()
+        End Try
     End Sub
 
     ' The texts of the message boxes the job shows; each is closed with OK.
@@ -118,9 +121,12 @@ Public Class HostsTests
         Registry.CurrentUser.CreateSubKey("SOFTWARE\Valve\Steam").SetValue("SteamPath", Path.Combine(Stubs, "steam"))
         Dim Main = My.MyProject.Forms.MainView
         Main.Show()
+        ' "Your location" on the locations tab, "get user location" on the vehicles tab; each asks the game.
         For Each Button In {Main.btSetYourLocation, Main.btGetUserLocation}
+            Main.TabControl1.SelectedTab = If(Button Is Main.btSetYourLocation, Main.TabPage1, Main.TabPage5)
             My.Settings.SteamID = ""
-            Messages(Sub() Button.PerformClick())
+            Dim Clicked = Button
+            Messages(Sub() Clicked.PerformClick())
             Assert.Equal("76561198000000001", My.Settings.SteamID)
             Assert.Equal("Admin Anna", My.Settings.SteamName)
         Next
