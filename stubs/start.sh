@@ -27,10 +27,7 @@ mkdir -p "${XDG_DATA_HOME:-$HOME/.local/share}/temp"
 # SAM's settings (JSON of My.Settings): the web hosts at 127.0.0.1.
 cfg="$HOME/AppData/Local/SAM/SAM_UserConfig.config"
 mkdir -p "${cfg%/*}"
-# A first one holds every setting's default: under Mono, settings missing from it are saved empty.
-[ -s "$cfg" ] || awk -F'[<>"]' -v dir="${cfg%/*}" '/<Setting Name=/ { n = $3 }
-    /<Value Profile=/ { printf "%s\"%s\":\"%s\"", s ? "," : "{", n, n == "SettingPath" ? dir : $5; s = 1 }
-    END { print "}" }' "$root/src/My/Settings.settings" > "$cfg"
+[ -s "$cfg" ] || echo '{"BattleMetricsUrl":"","UpdateUrl":""}' > "$cfg"
 for kv in "BattleMetricsUrl=http://127.0.0.1:$port/" "UpdateUrl=http://127.0.0.1:$port/SAM/"; do
     k="${kv%%=*}" v="${kv#*=}"
     if grep -q "\"$k\"" "$cfg"; then
