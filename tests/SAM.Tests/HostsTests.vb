@@ -51,7 +51,7 @@ Public Class HostsTests
         End Try
     End Sub
 
-    ' The texts of the message boxes the job shows; each is closed with OK.
+    ' The texts of the message boxes the job shows; each is closed.
     Private Shared Function Messages(job As Action) As List(Of String)
         Dim Seen As New List(Of String)
         Reply(Of MsgBoxView)(job, Sub(box)
@@ -68,6 +68,8 @@ Public Class HostsTests
         Using StandBy As New StandByView()
             StandBy.Show()
             WaitFor(Function() StandBy.SAM.Text.Contains("|"))
+            ' As going back to the main window does, so that the refresh does not outlive the window.
+            StandBy.ServerInfoThread.Abort()
             Assert.Equal($"5/32 | {Tools.GetStr("Rank")} 1208   {Tools.GetStr("Time")}03:05", StandBy.SAM.Text)
         End Using
     End Sub
@@ -154,6 +156,8 @@ Public Class HostsTests
     ' RelogWatcher reads the log 10 s after the window is made (the baseline) and again 30 s later.
     <Fact>
     Public Sub LoginLineInTheGamesLogUnticksTheShowInfoBoxes()
+        ' The main window made before the log is there does not watch it; only the new one does.
+        My.MyProject.Forms.MainView.Show()
         Dim GameLog = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "/SCUM/Saved/Logs/SCUM.log"
         Directory.CreateDirectory(Path.GetDirectoryName(GameLog))
         Dim Login = "LogSCUM: '76561198000000001:Anna(1)' logged in at: ?" & Environment.NewLine
@@ -164,6 +168,7 @@ Public Class HostsTests
             WaitFor(Function() False, 15)
             File.AppendAllText(GameLog, Login)
             WaitFor(Function() Not Main.chbShowPlayerInfos.Checked, 40)
+            Main.RelogWatch.Dispose()
             Assert.False(Main.chbShowPlayerInfos.Checked)
         End Using
         File.Delete(GameLog)
