@@ -9,6 +9,7 @@ Imports SAM.Views
 <Collection("UI")>
 Public Class HostsTests
     Private Shared ReadOnly Stubs As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../stubs"))
+    Private Shared ReadOnly Update As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "sam-hosts-update")).FullName
 
     ' The web stand-in on a free port of 127.0.0.1, serving the update files of the given folder.
     Private Shared Function WebHostAt(updateFolder As String) As String
@@ -61,9 +62,16 @@ Public Class HostsTests
         Return Seen
     End Function
 
+    ' Each test reaches this machine only: both addresses point at a web stand-in, whose update
+    ' folder holds no version until a test writes one.
+    Public Sub New()
+        File.Delete(Path.Combine(Update, "version.txt"))
+        My.Settings.BattleMetricsUrl = WebHostAt(Update)
+        My.Settings.UpdateUrl = My.Settings.BattleMetricsUrl & "SAM/"
+    End Sub
+
     <Fact>
     Public Sub StandByShowsPlayersAndRankOfTheStoredServer()
-        My.Settings.BattleMetricsUrl = WebHostAt(Stubs)
         My.Settings.ServerID = "4711002"
         Using StandBy As New StandByView()
             StandBy.Show()
@@ -76,7 +84,6 @@ Public Class HostsTests
 
     <Fact>
     Public Sub ServerBrowserFindsServersByNameAndStoresTheChosenOne()
-        My.Settings.BattleMetricsUrl = WebHostAt(Stubs)
         Dim Main = My.MyProject.Forms.MainView
         Main.Show()
         Dim Found As New List(Of String)
@@ -99,9 +106,7 @@ Public Class HostsTests
     Public Sub CheckForUpdateReportsWhatTheUpdateServerHolds()
         Dim Main = My.MyProject.Forms.MainView
         Main.Show()
-        Dim Update = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "sam-hosts-update")).FullName
         Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "/temp")
-        My.Settings.UpdateUrl = WebHostAt(Update) & "SAM/"
         File.WriteAllText(Path.Combine(Update, "version.txt"), Main.Config.AppVersion)
         Assert.Equal({Tools.GetStr("UpdateNotExist")}, Messages(Sub() Main.tsmiCheckForUpdate.PerformClick()))
         ' The check at start stays silent.
