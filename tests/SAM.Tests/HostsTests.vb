@@ -9,6 +9,7 @@ Imports SAM.Views
 <Collection("UI")>
 Public Class HostsTests
     Private Shared ReadOnly Stubs As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../stubs"))
+    Private Shared ReadOnly Update As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "sam-hosts-update")).FullName
 
     ' The web stand-in on a free port of 127.0.0.1, serving the update files of the given folder.
     Private Shared Function WebHostAt(updateFolder As String) As String
@@ -44,11 +45,14 @@ Public Class HostsTests
                                   Poll.Start()
                               End Sub
         Poll.Start()
-        job()
-        Poll.Stop()
+        Try
+            job()
+        Finally
+            Poll.Dispose()
+        End Try
     End Sub
 
-    ' The texts of the message boxes the job shows; each is closed with OK.
+    ' The texts of the message boxes the job shows; each is closed.
     Private Shared Function Messages(job As Action) As List(Of String)
         Dim Seen As New List(Of String)
         Reply(Of MsgBoxView)(job, Sub(box)
@@ -58,20 +62,28 @@ Public Class HostsTests
         Return Seen
     End Function
 
+    ' Each test reaches this machine only: both addresses point at a web stand-in, whose update
+    ' folder holds no version until a test writes one.
+    Public Sub New()
+        File.Delete(Path.Combine(Update, "version.txt"))
+        My.Settings.BattleMetricsUrl = WebHostAt(Update)
+        My.Settings.UpdateUrl = My.Settings.BattleMetricsUrl & "SAM/"
+    End Sub
+
     <Fact>
     Public Sub StandByShowsPlayersAndRankOfTheStoredServer()
-        My.Settings.BattleMetricsUrl = WebHostAt(Stubs)
         My.Settings.ServerID = "4711002"
         Using StandBy As New StandByView()
             StandBy.Show()
             WaitFor(Function() StandBy.SAM.Text.Contains("|"))
+            ' As going back to the main window does, so that the refresh does not outlive the window.
+            StandBy.ServerInfoThread.Abort()
             Assert.Equal($"5/32 | {Tools.GetStr("Rank")} 1208   {Tools.GetStr("Time")}03:05", StandBy.SAM.Text)
         End Using
     End Sub
 
     <Fact>
     Public Sub ServerBrowserFindsServersByNameAndStoresTheChosenOne()
-        My.Settings.BattleMetricsUrl = WebHostAt(Stubs)
         Dim Main = My.MyProject.Forms.MainView
         Main.Show()
         Dim Found As New List(Of String)
@@ -94,9 +106,7 @@ Public Class HostsTests
     Public Sub CheckForUpdateReportsWhatTheUpdateServerHolds()
         Dim Main = My.MyProject.Forms.MainView
         Main.Show()
-        Dim Update = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "sam-hosts-update")).FullName
         Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "/temp")
-        My.Settings.UpdateUrl = WebHostAt(Update) & "SAM/"
         File.WriteAllText(Path.Combine(Update, "version.txt"), Main.Config.AppVersion)
         Assert.Equal({Tools.GetStr("UpdateNotExist")}, Messages(Sub() Main.tsmiCheckForUpdate.PerformClick()))
         ' The check at start stays silent.
@@ -118,9 +128,12 @@ Public Class HostsTests
         Registry.CurrentUser.CreateSubKey("SOFTWARE\Valve\Steam").SetValue("SteamPath", Path.Combine(Stubs, "steam"))
         Dim Main = My.MyProject.Forms.MainView
         Main.Show()
+        ' "Your location" on the locations tab, "get user location" on the vehicles tab; each asks the game.
         For Each Button In {Main.btSetYourLocation, Main.btGetUserLocation}
+            Main.TabControl1.SelectedTab = If(Button Is Main.btSetYourLocation, Main.TabPage1, Main.TabPage5)
             My.Settings.SteamID = ""
-            Messages(Sub() Button.PerformClick())
+            Dim Clicked = Button
+            Messages(Sub() Clicked.PerformClick())
             Assert.Equal("76561198000000001", My.Settings.SteamID)
             Assert.Equal("Admin Anna", My.Settings.SteamName)
         Next
@@ -148,6 +161,8 @@ Public Class HostsTests
     ' RelogWatcher reads the log 10 s after the window is made (the baseline) and again 30 s later.
     <Fact>
     Public Sub LoginLineInTheGamesLogUnticksTheShowInfoBoxes()
+        ' The main window made before the log is there does not watch it; only the new one does.
+        My.MyProject.Forms.MainView.Show()
         Dim GameLog = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "/SCUM/Saved/Logs/SCUM.log"
         Directory.CreateDirectory(Path.GetDirectoryName(GameLog))
         Dim Login = "LogSCUM: '76561198000000001:Anna(1)' logged in at: ?" & Environment.NewLine
@@ -158,6 +173,7 @@ Public Class HostsTests
             WaitFor(Function() False, 15)
             File.AppendAllText(GameLog, Login)
             WaitFor(Function() Not Main.chbShowPlayerInfos.Checked, 40)
+            Main.RelogWatch.Dispose()
             Assert.False(Main.chbShowPlayerInfos.Checked)
         End Using
         File.Delete(GameLog)
