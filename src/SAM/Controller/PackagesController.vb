@@ -181,8 +181,8 @@ Namespace SAM.Controller
 
         End Sub
         ''' <summary>
-        ''' Splits on Environment.NewLine only if a CR is present. Content without one, including
-        ''' LF-only text, is sent as a single line.
+        ''' Splits on Environment.NewLine, which joins the lines of Package.Content. Content without
+        ''' one is sent as a single line.
         ''' </summary>
         Public Sub SpawnPackage(ByVal PackageName As String)
             If PackageName = "" Then
@@ -191,7 +191,7 @@ Namespace SAM.Controller
             Dim PackageContent As String = GetPackageContent(PackageName)
             Dim stringSeparators() As String = {Environment.NewLine}
             If (Not PackageContent = "") Then
-                If PackageContent.Contains(Convert.ToChar(13)) Then
+                If PackageContent.Contains(Environment.NewLine) Then
                     Dim result As String() = PackageContent.Split(stringSeparators, StringSplitOptions.None)
                     For Each Item As String In result
                         SpawnItemFromPackage(Item)
