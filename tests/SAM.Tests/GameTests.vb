@@ -61,8 +61,14 @@ Public Class GameTests
                               End Sub
         Poll.Start()
         job()
-        ' The last keys may still be on their way to the game.
-        For i = 1 To 10 : Application.DoEvents() : Threading.Thread.Sleep(100) : Next
+        ' The last keys, later pages and late questions may still be on their way: wait until the
+        ' game's log has been quiet for two seconds.
+        Dim Count = -1, Quiet = 0
+        While Quiet < 20
+            Application.DoEvents() : Threading.Thread.Sleep(100)
+            Dim Seen = If(File.Exists(Game.LogFile), File.ReadAllLines(Game.LogFile).Length, 0)
+            Quiet = If(Seen = Count, Quiet + 1, 0) : Count = Seen
+        End While
         Poll.Stop()
         Return File.ReadAllLines(Game.LogFile).Skip(Before).Concat(Shown).ToList()
     End Function
