@@ -10,4 +10,4 @@ data="$(realpath "${1:-data}")"
 [ -f bin/Debug/net48/ScumClient.exe ] || dotnet build -v q ScumClient.vbproj >&2
 mkdir -p "$dir/bin"
 [ -e "$dir/bin/SCUM" ] || ln "$(readlink -f "$(command -v mono)")" "$dir/bin/SCUM"
-exec -a SCUM "$dir/bin/SCUM" bin/Debug/net48/ScumClient.exe "$data" "$dir/chat.log"
+exec "$dir/bin/SCUM" bin/Debug/net48/ScumClient.exe "$data" "$dir/chat.log"

@@ -8,7 +8,7 @@ Imports SAM.Views
 Public Class ScumClientFixture
     Implements IDisposable
     Public Shared ReadOnly Stubs As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../stubs"))
-    Public ReadOnly LogFile As String = Path.Combine(Path.GetTempPath(), "sam-game-tests", "chat.log")
+    Public ReadOnly LogFile As String = Path.Combine(Path.GetTempPath(), "sam-game-" & Path.GetRandomFileName(), "chat.log")
     Private ReadOnly GameId As Integer
 
     Public Sub New()
@@ -29,6 +29,7 @@ Public Class ScumClientFixture
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Process.GetProcessById(GameId).Kill()
+        Directory.Delete(Path.GetDirectoryName(LogFile), True)
     End Sub
 End Class
 
@@ -299,7 +300,7 @@ Public Class GameTests
     Public Sub GetFlagsReadsEveryPage()
         Assert.Equal({"#listflags 1 true", "#listflags 2 True", "#listflags 3 True"}, Sent(Sub() Press(Main.btGetFlags)))
         Assert.Equal("12", Main.lblFlagCount.Text)
-        Assert.Contains("| No Owner | 209 | X=-200000.0 Y=150000.0 Z=50.0", Main.clbFlags.Items.Cast(Of String))
+        Assert.Contains("| No Owner | 205 | X=10000.0 Y=10000.0 Z=10.0", Main.clbFlags.Items.Cast(Of String))
     End Sub
 
     <Fact>
