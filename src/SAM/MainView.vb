@@ -478,16 +478,15 @@ Partial Public Class MainView
     End Sub
 
     ''' <summary>
-    ''' Requires exactly one selected entry, but removes the command by the text box content, not by
-    ''' the selected item.
+    ''' Requires exactly one selected entry and removes the command selected in the list.
     ''' </summary>
     Private Sub RemoveCommand()
         If lsbCommands.SelectedItems.Count <> 1 Then Exit Sub
-        CommandsCtrl.Remove(tbCurrentCommand.Text)
+        CommandsCtrl.Remove(lsbCommands.SelectedItem.ToString())
     End Sub
 
     Private Sub SendCommand()
-        Command = New Command(tbCurrentCommand.Text)
+        Dim Command As New Command(tbCurrentCommand.Text)
         If Command.IsValid Then
             ' Commands whose lowercased base starts with the spawn prefix go through the package
             ' controller. All others are sent as plain commands.
@@ -647,8 +646,8 @@ Partial Public Class MainView
                 btSendCurrentCommand.Enabled = True
             End If
         End If
-        ' With neither combo box active, the command becomes "<base> <number>". Command must
-        ' already be set by SendCommand, since its CommandBase is read here.
+        ' With neither combo box active, the command becomes "<base> <number>", the base of the
+        ' command chosen in the list.
         If cmbAnimals.Enabled = False And cmbZombies.Enabled = False Then
             InsertNumberIntoCommand()
             tbCurrentCommand.Text = Command.CommandBase & " " & tbNumber.Text

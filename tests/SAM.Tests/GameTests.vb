@@ -246,10 +246,34 @@ Public Class GameTests
     <Fact>
     Public Sub CommandWithOwnLocationIsSent()
         Registry.CurrentUser.CreateSubKey("SOFTWARE\Valve\Steam").SetValue("SteamPath", Path.Combine(ScumClientFixture.Stubs, "steam"))
-        Main.CommandsCtrl.Remove("#teleport ")
+        Main.CommandsCtrl.Remove("#teleport,location ")
         Main.CommandsCtrl.Save("#Teleport,location")
         Main.lsbCommands.SelectedItem = Main.lsbCommands.Items.Cast(Of String)().First(Function(c) c.StartsWith("#teleport,"))
         Assert.Equal({"#location 76561198000000001 true", "#teleport -117520.5 -66730.2 36120.0 "}, Sent(Sub() Press(Main.btCommandLocation, Main.btSendCurrentCommand)))
+    End Sub
+
+    ' Saves and deletes from the list leave the other lines of Commands.lst as they are, and a send
+    ' leaves the chosen command in place for the next one.
+    <Fact>
+    Public Sub CommandsAreSavedDeletedAndSentTwice()
+        File.WriteAllLines(Main.Config.CommandFilePath, {"#setweather,number", "#teleport,location", "#spawnanimal,animal|number", "#settime 12", "#MapTeleport"})
+        Main.CommandsCtrl.ReadCommands()
+        Assert.Equal({"#setweather 2 ", "#setweather 3 "},
+                     Sent(Sub()
+                              For Each Line In {"#spawnzombie,zombie|number", "#showflaginfo true"}
+                                  Main.tbCurrentCommand.Text = Line : Press(Main.btCommandSave)
+                              Next
+                              For Each Line In {"#settime 12 ", "#teleport,location ", "#mapteleport "}
+                                  Main.lsbCommands.SelectedItem = Line : Press(Main.btDeleteCommand)
+                              Next
+                              Main.lsbCommands.SelectedItem = "#setweather,number "
+                              Main.tbNumber.Text = "2" : Press(Main.btSendCurrentCommand)
+                              Main.tbNumber.Text = "3" : Press(Main.btSendCurrentCommand)
+                          End Sub))
+        Dim Kept = {"#setweather,number", "#spawnanimal,animal|number", "#spawnzombie,zombie|number", "#showflaginfo true"}
+        Assert.Equal(Kept, File.ReadAllLines(Main.Config.CommandFilePath))
+        Main.CommandsCtrl.ReadCommands()
+        Assert.Equal(Kept, Main.CommandsCtrl.List.Select(Function(c) c.CommandFullString))
     End Sub
 #End Region
 

@@ -35,7 +35,6 @@ Namespace SAM.Controller
                     If line <> "" Then
                         If line.Substring(0, 1) = "#" Then
                             Dim obj As New Command(line)
-                            obj.ReadCommandInfos(line)
                             ' Lines that do not form a valid Command are skipped and do not appear
                             ' in List.
                             If obj.IsValid Then
@@ -96,7 +95,7 @@ Namespace SAM.Controller
             Dim _removed As Boolean = False
 
             For Each cmd As Command In Me.List
-                If cmd.CommandBase = value Then
+                If cmd.Command = value Then
                     Me.List.Remove(cmd)
                     _removed = True
                     ' Leaving the loop right after Remove keeps the For Each from continuing over

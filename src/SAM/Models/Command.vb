@@ -43,7 +43,7 @@ Public Class Command
         If Value.Contains(",") Then
             CommandBase = Value.Split(Convert.ToChar(","))(0)
             ParameterType = Value.Split(Convert.ToChar(","))(1)
-            If Value.Contains("|") Then
+            If ParameterType.Contains("|") Then
                 Parameters.Add(ParameterType.Split(Convert.ToChar("|"))(0).Trim)
                 Parameters.Add(ParameterType.Split(Convert.ToChar("|"))(1).Trim)
             Else
@@ -112,20 +112,8 @@ Public Class Command
 
 
     Private Function GetCommandFullString() As String
-        Dim _FullParamString As String = ""
-        Select Case Parameters.Count
-            Case Is = 0
-                Return Me.Command
-            Case Is = 1
-                Return $"{Me.Command},{Me.Parameters.Item(0)}"
-            ' Several parameters are joined with "|", leaving a trailing "|".
-            Case Else
-                For Each sParam As String In Me.Parameters
-                    _FullParamString += $"{sParam}|"
-                Next
-                Return $"{Me.Command},{_FullParamString}"
-        End Select
-
+        ' Command holds the whole line, ",types" included, with the trailing space of its setter.
+        Return Me.Command.TrimEnd()
     End Function
 
     Public ReadOnly Property CommandFullString As String
