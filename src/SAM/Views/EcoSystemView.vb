@@ -277,12 +277,19 @@ Public Class EcoSystemView
         Next
 
         For j As Integer = 0 To dgvScumItems.Rows.Count - 1
-            dgvScumItems.Rows(j).Cells("IsPartOfEcoSystem") = Column0Cell.Clone
-            dgvScumItems.Rows(j).Cells("TraderType") = Column2Cell.Clone
-            dgvScumItems.Rows(j).Cells("MainTag") = Column3Cell.Clone
-            dgvScumItems.Rows(j).Cells("CanPurchased") = Column1Cell.Clone
+            ReplaceCell(dgvScumItems.Rows(j), "IsPartOfEcoSystem", Column0Cell.Clone)
+            ReplaceCell(dgvScumItems.Rows(j), "TraderType", Column2Cell.Clone)
+            ReplaceCell(dgvScumItems.Rows(j), "MainTag", Column3Cell.Clone)
+            ReplaceCell(dgvScumItems.Rows(j), "CanPurchased", Column1Cell.Clone)
         Next
 
+    End Sub
+
+    ' Mono's cell indexer inserts the new cell before the old one instead of replacing it, so
+    ' there the old one is removed.
+    Private Sub ReplaceCell(Row As DataGridViewRow, ColumnName As String, Cell As DataGridViewCell)
+        Row.Cells(ColumnName) = Cell
+        If Environment.OSVersion.Platform = PlatformID.Unix Then Row.Cells.RemoveAt(Cell.ColumnIndex + 1)
     End Sub
 
     ''' <summary>
@@ -427,6 +434,8 @@ Public Class EcoSystemView
                 JsonFile = File.CreateText(ExportPath)
 
                 For i = 0 To dgvScumItems.Rows.Count - 1
+                    ' The new-row placeholder of a user list holds no values.
+                    If dgvScumItems.Rows(i).IsNewRow Then Continue For
 
                     If (Not cbOnlySelectedRows.Checked And dgvScumItems.Rows.Count > 0) Or Not cbOnlySelectedRows.Checked Then
 
@@ -483,7 +492,7 @@ Public Class EcoSystemView
 
                 JsonFile.Close()
                 ' Opens the exported file with the program associated with .txt.
-                Process.Start(ExportPath)
+                Tools.StartProcess(ExportPath)
 
             End If
         End If
@@ -491,9 +500,8 @@ Public Class EcoSystemView
     End Sub
 
     ''' <summary>
-    ''' Runs from RowsAdded. It fills a row the user has just started in a user list with default
-    ''' values and drop-down cells. All other RowsAdded events (main data, loading, filtering)
-    ''' return at the guard.
+    ''' Runs from UserAddedRow. It fills the row the user has just started in a user list (the
+    ''' current row) with default values and drop-down cells.
     ''' </summary>
     Private Sub AddRowToUserList()
 
@@ -526,24 +534,21 @@ Public Class EcoSystemView
 
         'Initialisierung mit Default Werten
 
-        dgvScumItems.Rows(dgvScumItems.Rows.Count - 2).Cells("PriceBuy").Value = "-1"
-        dgvScumItems.Rows(dgvScumItems.Rows.Count - 2).Cells("PriceSell").Value = "-1"
-        dgvScumItems.Rows(dgvScumItems.Rows.Count - 2).Cells("Multiplication").Value = "-1"
-        dgvScumItems.Rows(dgvScumItems.Rows.Count - 2).Cells("SubTagsAsText").Value = "none"
-        dgvScumItems.Rows(dgvScumItems.Rows.Count - 2).Cells("Comments").Value = "-"
-        dgvScumItems.Rows(dgvScumItems.Rows.Count - 2).Cells("Mark").Value = "-"
+        dgvScumItems.CurrentRow.Cells("PriceBuy").Value = "-1"
+        dgvScumItems.CurrentRow.Cells("PriceSell").Value = "-1"
+        dgvScumItems.CurrentRow.Cells("Multiplication").Value = "-1"
+        dgvScumItems.CurrentRow.Cells("SubTagsAsText").Value = "none"
+        dgvScumItems.CurrentRow.Cells("Comments").Value = "-"
+        dgvScumItems.CurrentRow.Cells("Mark").Value = "-"
 
-        ' Rows.Count - 2 above and the stored count here both address the row just committed,
-        ' because the placeholder row always stays last. With 7 rows and a count of 5, both point
-        ' to index 5.
-        dgvScumItems(5, CInt(lblItemsCount.Text)) = Column3Cell.Clone
-        CType(dgvScumItems.Rows(CInt(lblItemsCount.Text)).Cells("MainTag"), DataGridViewComboBoxCell).Value = "Others"
-        dgvScumItems(4, CInt(lblItemsCount.Text)) = Column1Cell.Clone
-        CType(dgvScumItems.Rows(CInt(lblItemsCount.Text)).Cells("CanPurchased"), DataGridViewComboBoxCell).Value = "default"
-        dgvScumItems(7, CInt(lblItemsCount.Text)) = Column2Cell.Clone
-        CType(dgvScumItems.Rows(CInt(lblItemsCount.Text)).Cells("TraderType"), DataGridViewComboBoxCell).Value = "Trader"
-        dgvScumItems(8, CInt(lblItemsCount.Text)) = Column0Cell.Clone
-        CType(dgvScumItems.Rows(CInt(lblItemsCount.Text)).Cells("IsPartOfEcoSystem"), DataGridViewComboBoxCell).Value = "1"
+        ReplaceCell(dgvScumItems.CurrentRow, "MainTag", Column3Cell.Clone)
+        CType(dgvScumItems.CurrentRow.Cells("MainTag"), DataGridViewComboBoxCell).Value = "Others"
+        ReplaceCell(dgvScumItems.CurrentRow, "CanPurchased", Column1Cell.Clone)
+        CType(dgvScumItems.CurrentRow.Cells("CanPurchased"), DataGridViewComboBoxCell).Value = "default"
+        ReplaceCell(dgvScumItems.CurrentRow, "TraderType", Column2Cell.Clone)
+        CType(dgvScumItems.CurrentRow.Cells("TraderType"), DataGridViewComboBoxCell).Value = "Trader"
+        ReplaceCell(dgvScumItems.CurrentRow, "IsPartOfEcoSystem", Column0Cell.Clone)
+        CType(dgvScumItems.CurrentRow.Cells("IsPartOfEcoSystem"), DataGridViewComboBoxCell).Value = "1"
 
         ' Advances the stored count so the next guard check compares against the new total. The
         ' Integer result is converted to String implicitly.
@@ -651,7 +656,7 @@ Public Class EcoSystemView
         For Each row As DataGridViewRow In dgvScumItems.Rows
 
             'ID-Column=0 EmptyRow
-            If Convert.IsDBNull(row.Cells(0)) Then
+            If Convert.IsDBNull(row.Cells(0).Value) Then
                 dgvScumItems.Rows.Remove(row)
             End If
 
@@ -896,7 +901,8 @@ Public Class EcoSystemView
 
         ' Now translate the contents of the grid to the table.
         For i As Integer = 0 To dgvScumItems.Rows.Count - 1
-            If (cbOnlySelectedRows.Checked And dgvScumItems.Rows(i).Selected) Or Not cbOnlySelectedRows.Checked Then
+            ' The new-row placeholder at the end holds no values and is left out.
+            If Not dgvScumItems.Rows(i).IsNewRow And ((cbOnlySelectedRows.Checked And dgvScumItems.Rows(i).Selected) Or Not cbOnlySelectedRows.Checked) Then
                 values(0) = dgvScumItems.Rows(i).Cells("ItemName").Value.ToString
                 values(1) = dgvScumItems.Rows(i).Cells("PriceBuy").Value.ToString
                 values(2) = dgvScumItems.Rows(i).Cells("PriceSell").Value.ToString
@@ -1057,7 +1063,7 @@ Public Class EcoSystemView
     Private Sub btMergeDataTables_Click(sender As Object, e As EventArgs) Handles btMergeDataTables.Click
         MergeData()
     End Sub
-    Private Sub cmbUserLists_TextChanged(sender As Object, e As EventArgs) Handles cmbUserLists.TextChanged
+    Private Sub cmbUserLists_TextChanged(sender As Object, e As EventArgs) Handles cmbUserLists.TextChanged, cmbUserLists.SelectedIndexChanged
         ManageSaveAndMergeControl()
     End Sub
     Private Sub btSaveAs_Click(sender As Object, e As EventArgs) Handles btSaveAs.Click
@@ -1071,8 +1077,13 @@ Public Class EcoSystemView
 
         EcoToolsView.Show(Me)
     End Sub
-    Private Sub dgvScumItems_RowsAdded(sender As Object, e As DataGridViewRowsAddedEventArgs) Handles dgvScumItems.RowsAdded
+    ' Mono raises no RowsAdded for rows of a bound grid, but both raise UserAddedRow.
+    Private Sub dgvScumItems_UserAddedRow(sender As Object, e As DataGridViewRowEventArgs) Handles dgvScumItems.UserAddedRow
         AddRowToUserList()
+    End Sub
+    ' Mono's grid cancels a new row left uncommitted when it moves on to the next one.
+    Private Sub dgvScumItems_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles dgvScumItems.CellEndEdit
+        UserItemBindingSource.EndEdit()
     End Sub
     Private Sub dgvScumItems_UserDeletedRow(sender As Object, e As DataGridViewRowEventArgs) Handles dgvScumItems.UserDeletedRow
         CalcItemsCount()

@@ -37,9 +37,9 @@ Public Class EcoToolsView
         End If
 
         With MyParentForm
-            ' A red ForeColor on the parent turns this window read-only. Only controls placed
-            ' directly inside a group box are reached by this loop.
-            If .ForeColor = Color.Red Then
+            ' The parent's red view label (its main data) turns this window read-only. Only controls
+            ' placed directly inside a group box are reached by this loop.
+            If .lblCurrentView.ForeColor = Color.Red Then
 
                 For Each GroupBox As System.Windows.Forms.GroupBox In Me.Controls.OfType(Of System.Windows.Forms.GroupBox)()
                     For Each ct As Control In GroupBox.Controls
@@ -195,7 +195,7 @@ Public Class EcoToolsView
         ' VB's And binds tighter than Or, so a row qualifies when "all" is chosen, or when
         ' "selected" is chosen and the row itself is selected. Rows whose first cell is empty are
         ' skipped.
-        If CurrentRow.Cells(0).Value.ToString <> "" AndAlso (rbAll.Checked Or rbSelected.Checked And CurrentRow.Selected) Then
+        If Convert.ToString(CurrentRow.Cells(0).Value) <> "" AndAlso (rbAll.Checked Or rbSelected.Checked And CurrentRow.Selected) Then
             Select Case ParamName
                 ' Cells are addressed by the parent grid's column names, so renaming a column
                 ' there breaks the matching case here. A ParamName that matches no case changes

@@ -1,0 +1,144 @@
+Imports SAM.Views
+
+' The trader system as a user runs it: Options > Trader system in the main window, on the shipped xml data.
+<Collection("UI")>
+Public Class TraderSystemTests
+
+    Private Shared Function OpenTraderSystem() As EcoSystemView
+        My.MyProject.Forms.MainView.Show()
+        My.MyProject.Forms.MainView.tsmiTraderSystem.PerformClick()
+        Return Application.OpenForms.OfType(Of EcoSystemView)().Single()
+    End Function
+
+    ' Save as from the grid, naming the list.
+    Private Shared Sub SaveAs(eco As EcoSystemView, name As String)
+        EconomyManagerTests.Answer(Of InputView)(Sub(f)
+                                                     f.Input.Text = name
+                                                     f.btOk.PerformClick()
+                                                 End Sub)
+        eco.btSaveAs.PerformClick()
+    End Sub
+
+    Private Shared Function Column(eco As EcoSystemView, name As String) As IEnumerable(Of String)
+        Return From row In eco.dgvScumItems.Rows.Cast(Of DataGridViewRow)() Where Not row.IsNewRow Select Value = row.Cells(name).Value.ToString()
+    End Function
+
+    <Fact>
+    Public Sub DropDownCellsStandInTheirColumnsAlsoAfterFilterChanges()
+        Dim eco = OpenTraderSystem()
+        Dim grid = eco.dgvScumItems
+        Try
+            For Each SetFilter As Action In {Sub() eco.tbItemName.Text = "", Sub() eco.tbItemName.Text = "a",
+                                             Sub() eco.cmbTrader.Text = "Armory", Sub() eco.tbSubTag.Text = "Ammo"}
+                SetFilter()
+                Assert.NotEmpty(grid.Rows)
+                For Each row As DataGridViewRow In grid.Rows
+                    Assert.Equal(grid.ColumnCount, row.Cells.Count)
+                    Assert.Equal({"CanPurchased", "MainTag", "TraderType", "IsPartOfEcoSystem"},
+                                 From c In row.Cells.OfType(Of DataGridViewComboBoxCell)() Select grid.Columns(c.ColumnIndex).Name)
+                Next
+            Next
+        Finally
+            eco.btOk.PerformClick()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UserListIsSavedChosenLoadedMergedGivenANewRowAndSavedAgain()
+        Dim eco = OpenTraderSystem()
+        Dim file = eco.sXMLPath & "\TraderTest.userxml"
+        Dim grid = eco.dgvScumItems
+        Try
+            eco.tbItemName.Text = "Weapon"
+            SaveAs(eco, "TraderTest")
+            eco.btReload.PerformClick()
+            eco.cmbUserLists.SelectedItem = "TraderTest"
+            Assert.True(eco.btLoad.Enabled)
+            eco.btLoad.PerformClick()
+            Assert.Equal({"Weapon_AK47", "Weapon_M1911"}, Column(eco, "ItemName"))
+
+            eco.btReload.PerformClick()
+            eco.tbItemName.Text = "Apple"
+            eco.cmbUserLists.SelectedItem = "TraderTest"
+            Assert.True(eco.btMergeDataTables.Enabled)
+            eco.btMergeDataTables.PerformClick()
+            Assert.Equal({"Weapon_AK47", "Weapon_M1911", "Apple"}, Column(eco, "ItemName"))
+
+            ' Typed into the new row and Enter.
+            grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells("ItemName")
+            grid.BeginEdit(True)
+            grid.EditingControl.Text = "Weapon_SVD"
+            grid.NotifyCurrentCellDirty(True)
+            grid.EndEdit()
+            EconomyManagerTests.Answer(Of QuestionView)(Sub(f) f.btYes.PerformClick())
+            eco.btSave.PerformClick()
+
+            Dim saved As New DataTable("ScumUserItems")
+            saved.ReadXml(file)
+            Assert.Equal({"Weapon_AK47", "Weapon_M1911", "Apple", "Weapon_SVD"}, From r In saved.Rows.Cast(Of DataRow)() Select r("ItemName"))
+            Assert.Equal({"Weapon_SVD", "-1", "-1", "-1", "default", "", "Others", "none", "Trader", "1", "-", "-"}, saved.Rows(3).ItemArray.Select(Function(v) v.ToString()))
+        Finally
+            IO.File.Delete(file)
+            eco.btOk.PerformClick()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub EcoToolsSetAllRowsOfAUserListButOnlyTheMarkOfTheMainData()
+        Dim eco = OpenTraderSystem()
+        Dim file = eco.sXMLPath & "\TraderTools.userxml"
+        Try
+            eco.btEcoTools.PerformClick()
+            Dim tools = eco.OwnedForms.OfType(Of EcoToolsView)().Single()
+            Assert.Equal({"btSetMark", "tbMark"}, From box In tools.Controls.OfType(Of GroupBox)() From c In box.Controls.Cast(Of Control)()
+                                                  Where c.Enabled AndAlso c.Visible AndAlso TypeOf c IsNot Label Select c.Name Order By Name)
+            tools.btOk.PerformClick()
+
+            eco.tbItemName.Text = "Weapon"
+            SaveAs(eco, "TraderTools")
+            eco.btEcoTools.PerformClick()
+            tools = eco.OwnedForms.OfType(Of EcoToolsView)().Single()
+            tools.rbAll.Checked = True
+            tools.tbPurchasePrice.Text = "70"
+            tools.btSetPurchasePrice.PerformClick()
+            tools.tbMultiplicateSellPrice.Text = "2"
+            tools.btMultiplicateSellPrice.PerformClick()
+            tools.btOk.PerformClick()
+            Assert.Equal({"70", "70"}, Column(eco, "PriceBuy"))
+            Assert.Equal({"3000", "800"}, Column(eco, "PriceSell"))
+        Finally
+            IO.File.Delete(file)
+            eco.btOk.PerformClick()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ExportJsonWritesTheFileAndHandsItToTheOpener()
+        Dim OpenerLog = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "trader-opener.log")
+        File.Delete(OpenerLog)
+        Environment.SetEnvironmentVariable("SAM_OPENER_LOG", OpenerLog)
+        Environment.SetEnvironmentVariable("PATH", Path.Combine(HostsTests.Stubs, "shell") & ":" & Environment.GetEnvironmentVariable("PATH"))
+        ' As stubs/start.sh makes it.
+        Dim Export = Path.Combine(Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop)).FullName, "TraderExport.txt")
+        Dim eco = OpenTraderSystem()
+        Dim list = eco.sXMLPath & "\TraderExport.userxml"
+        Try
+            ' From a user list, whose grid ends in the new-row placeholder.
+            eco.tbItemName.Text = "Apple"
+            SaveAs(eco, "TraderExport")
+            EconomyManagerTests.Answer(Of InputView)(Sub(f)
+                                                         f.Input.Text = "TraderExport"
+                                                         f.btOk.PerformClick()
+                                                     End Sub)
+            eco.btJsonExport.PerformClick()
+            HostsTests.WaitFor(Function() File.Exists(OpenerLog))
+            Assert.Equal({"xdg-open " & Export}, File.ReadAllLines(OpenerLog))
+            Assert.Equal({"{""tradeable-code"" : ""Apple"", ""base-purchase-price"" : ""10"", ""base-sell-price"" : ""3"", ""delta-price"" : ""1.0"", ""can-be-purchased"" : ""true"", ""required-famepoints"" : ""-1""},"},
+                         File.ReadAllLines(Export))
+        Finally
+            File.Delete(list)
+            File.Delete(Export)
+            eco.btOk.PerformClick()
+        End Try
+    End Sub
+End Class
