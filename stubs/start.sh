@@ -23,6 +23,7 @@ printf '<values>\n<value name="SteamPath" type="string">%s</value>\n</values>\n'
 
 # %LOCALAPPDATA% is ~/.local/share under Mono; the update check downloads into its temp folder.
 mkdir -p "${XDG_DATA_HOME:-$HOME/.local/share}/temp"
+mkdir -p "$HOME/Desktop"
 
 # SAM's settings (JSON of My.Settings): the web hosts at 127.0.0.1.
 cfg="$HOME/AppData/Local/SAM/SAM_UserConfig.config"

@@ -282,11 +282,12 @@ Partial Public Class MainView
         Dim counter As Integer
         ' With several entries selected, one name is numbered per vehicle. For example, "Quad"
         ' gives "Quad1", "Quad2" and so on, in selection order. An empty name changes nothing.
+        ' The selection is copied first, as each alias reloads the list (VehicleRenamed).
         If lsbVehicles.Items.Count > 1 And lsbVehicles.SelectedItems.Count > 1 Then
             counter = 1
             aliasName = Tools.GetUserInput(Tools.GetStr("InsertVehicleAlias"), "")
             If aliasName <> "" Then
-                For Each item As String In lsbVehicles.SelectedItems
+                For Each item As String In lsbVehicles.SelectedItems.Cast(Of String).ToList()
                     SetVehicleAlias(item, aliasName & counter.ToString())
                     counter += 1
                     Tools.GetSteamID(item)

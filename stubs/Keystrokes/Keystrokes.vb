@@ -36,7 +36,13 @@ Public Class SendKeys
                 Xdotool("key ctrl+v")
                 Dim Until = Now.AddMilliseconds(500)
                 Do : Application.DoEvents() : Loop Until Now > Until
-            Case Else : Xdotool("type --file -", keys)
+            Case Else
+                ' Line by line with Return between: a typed line break does not reach the chat as Return.
+                Dim Lines = keys.Split({vbCrLf, vbLf}, StringSplitOptions.None)
+                For i = 0 To Lines.Length - 1
+                    If i > 0 Then Xdotool("key Return")
+                    Xdotool("type --file -", Lines(i))
+                Next
         End Select
     End Sub
 End Class

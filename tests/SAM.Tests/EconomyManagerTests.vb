@@ -20,7 +20,7 @@ Public Class EconomyManagerTests
     End Sub
 
     ' Answers the next modal dialog of type T from within its own message loop.
-    Private Shared Sub Answer(Of T As Form)(act As Action(Of T))
+    Friend Shared Sub Answer(Of T As Form)(act As Action(Of T))
         Dim tick As New Timer With {.Interval = 50}
         AddHandler tick.Tick, Sub()
                                   Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault()

@@ -276,6 +276,19 @@ Public Class GameTests
     End Sub
 
     <Fact>
+    Public Sub AliasSetInVehicleInfoShowsInTheList()
+        Press(Main.btGetVehicles)
+        Main.lsbVehicles.SelectedItem = Main.lsbVehicles.Items.Cast(Of String)().First(Function(v) v.StartsWith("1003 "))
+        EconomyManagerTests.Answer(Of VehicleInfoView)(Sub(f)
+                                                           f.tbVehicleAlias.Text = "Dirt"
+                                                           f.btRenameCurrentVehicle.PerformClick()
+                                                           f.Close()
+                                                       End Sub)
+        Assert.Equal({"#renamevehicle 1003 Dirt"}, Sent(Sub() Main.tsmiVehicleInfo.PerformClick()))
+        Assert.Contains(Main.lsbVehicles.Items.Cast(Of String), Function(v) v.StartsWith("1003 | Dirt |"))
+    End Sub
+
+    <Fact>
     Public Sub GetSquadsListsSquadsAndTheirMembers()
         Assert.Equal({"#dumpallsquadsinfolist true"}, Sent(Sub() Press(Main.btGetSquads)))
         Assert.Equal({"Night Bears [NB] (SquadID: 12)", "Wolves (SquadID: 11)"}, Main.lsbSquads.Items.Cast(Of String))

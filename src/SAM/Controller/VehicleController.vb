@@ -91,6 +91,7 @@ Namespace SAM.Controller
             For Each Vehicle In Vehicles.List
                 If Vehicle.ID = VehicleID Then
                     Vehicle.VehicleAlias = VehicleAlias
+                    RaiseEvent VehicleRenamed()
                     Exit Sub
                 End If
             Next

@@ -241,7 +241,7 @@ Public Class AppConfig
         End If
         My.Settings.Save()
 
-        If Not Threading.Thread.CurrentThread.CurrentUICulture.ToString = My.Settings.Language.ToLower & "-" & My.Settings.Language.ToUpper Then
+        If Not Threading.Thread.CurrentThread.CurrentUICulture.ToString Like My.Settings.Language.ToLower & "*" Then
             Tools.SendMsg(Tools.GetStr("RestartRequired"))
         End If
     End Sub

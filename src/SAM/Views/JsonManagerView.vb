@@ -264,13 +264,13 @@ Public Class JsonManagerView
             ProcessProgressBar.Maximum = NodeCount
             RecursivScanTreeNode(tvJsonTree.Nodes.Item(0), sJsonString)
 
-            ' The text now ends with "]," and a CR LF from the last trader. The closing step cuts
-            ' these 4 characters, then closes the last array, "traders", the root object and the
+            ' The text now ends with "]," and a line break from the last trader. The closing step
+            ' cuts these, then closes the last array, "traders", the root object and the
             ' outer brace.
             ProcessProgressBar.Value = 0
 
             ' Json-String abschließen
-            sJsonString = sJsonString.Substring(0, sJsonString.Length - 4) & Environment.NewLine & "]" & Environment.NewLine & "}" & Environment.NewLine & "}" & Environment.NewLine & "}"
+            sJsonString = sJsonString.Substring(0, sJsonString.Length - ("]," & Environment.NewLine).Length) & Environment.NewLine & "]" & Environment.NewLine & "}" & Environment.NewLine & "}" & Environment.NewLine & "}"
 
             ' The backup must be taken before WriteAllText, because it copies the file as it is on
             ' disk. Its name is the day prefix plus "EconomyOverride.json" in the same folder, so
@@ -1235,7 +1235,7 @@ Public Class JsonManagerView
 
         ' Item aus der Json entfernen
         If IsItemNode() Then
-            tvJsonTree.Nodes.Remove(tvJsonTree.SelectedNode)
+            tvJsonTree.SelectedNode.Remove()
         End If
 
     End Sub
@@ -1325,7 +1325,7 @@ Public Class JsonManagerView
         If e.KeyCode = Keys.Delete AndAlso tsmiDeleteNode.Enabled AndAlso IsItemNode() Then
 
             ' Item aus der Json entfernen
-            tvJsonTree.Nodes.Remove(tvJsonTree.SelectedNode)
+            tvJsonTree.SelectedNode.Remove()
 
         End If
 

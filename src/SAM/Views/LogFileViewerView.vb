@@ -956,7 +956,7 @@ Public Class LogFileViewerView
     End Sub
 
     Private Sub btOpenFolder_Click(sender As Object, e As EventArgs) Handles btOpenFolder.Click
-        If Utils.Tools.CheckFileExist(Me.tbLogFilePath.Text, False) Then
+        If Utils.Tools.CheckFolderExist(Me.tbLogFilePath.Text, False) Then
             Utils.Tools.StartProcess(Me.tbLogFilePath.Text)
         End If
     End Sub
