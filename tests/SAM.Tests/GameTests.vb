@@ -247,7 +247,7 @@ Public Class GameTests
     Public Sub CommandWithOwnLocationIsSent()
         Registry.CurrentUser.CreateSubKey("SOFTWARE\Valve\Steam").SetValue("SteamPath", Path.Combine(ScumClientFixture.Stubs, "steam"))
         Main.CommandsCtrl.Remove("#teleport,location ")
-        Main.CommandsCtrl.Save("#Teleport,location")
+        Main.CommandsCtrl.Save("#teleport,location")
         Main.lsbCommands.SelectedItem = Main.lsbCommands.Items.Cast(Of String)().First(Function(c) c.StartsWith("#teleport,"))
         Assert.Equal({"#location 76561198000000001 true", "#teleport -117520.5 -66730.2 36120.0 "}, Sent(Sub() Press(Main.btCommandLocation, Main.btSendCurrentCommand)))
     End Sub
@@ -263,14 +263,14 @@ Public Class GameTests
                               For Each Line In {"#spawnzombie,zombie|number", "#showflaginfo true"}
                                   Main.tbCurrentCommand.Text = Line : Press(Main.btCommandSave)
                               Next
-                              For Each Line In {"#settime 12 ", "#teleport,location ", "#mapteleport "}
+                              For Each Line In {"#settime 12 ", "#teleport,location ", "#spawnanimal,animal|number "}
                                   Main.lsbCommands.SelectedItem = Line : Press(Main.btDeleteCommand)
                               Next
                               Main.lsbCommands.SelectedItem = "#setweather,number "
                               Main.tbNumber.Text = "2" : Press(Main.btSendCurrentCommand)
                               Main.tbNumber.Text = "3" : Press(Main.btSendCurrentCommand)
                           End Sub))
-        Dim Kept = {"#setweather,number", "#spawnanimal,animal|number", "#spawnzombie,zombie|number", "#showflaginfo true"}
+        Dim Kept = {"#setweather,number", "#MapTeleport", "#spawnzombie,zombie|number", "#showflaginfo true"}
         Assert.Equal(Kept, File.ReadAllLines(Main.Config.CommandFilePath))
         Main.CommandsCtrl.ReadCommands()
         Assert.Equal(Kept, Main.CommandsCtrl.List.Select(Function(c) c.CommandFullString))

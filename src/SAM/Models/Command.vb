@@ -20,7 +20,7 @@ Public Class Command
             Return _Command
         End Get
         Private Set(value As String)
-            _Command = value.ToLower & " "
+            _Command = value & " "
         End Set
     End Property
 
