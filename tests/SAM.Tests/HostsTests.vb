@@ -8,7 +8,7 @@ Imports SAM.Views
 ' run against the stand-ins of stubs/ (see README) as stubs/start.sh sets them up.
 <Collection("UI")>
 Public Class HostsTests
-    Friend Shared ReadOnly Stubs As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../stubs"))
+    Private Shared ReadOnly Stubs As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../stubs"))
     Private Shared ReadOnly Update As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "sam-hosts-update")).FullName
 
     ' The web stand-in on a free port of 127.0.0.1, serving the update files of the given folder.

@@ -117,7 +117,7 @@ Public Class TraderSystemTests
         Dim OpenerLog = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "trader-opener.log")
         File.Delete(OpenerLog)
         Environment.SetEnvironmentVariable("SAM_OPENER_LOG", OpenerLog)
-        Environment.SetEnvironmentVariable("PATH", Path.Combine(HostsTests.Stubs, "shell") & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Environment.SetEnvironmentVariable("PATH", Path.Combine(ScumClientFixture.Stubs, "shell") & ":" & Environment.GetEnvironmentVariable("PATH"))
         ' As stubs/start.sh makes it.
         Dim Export = Path.Combine(Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop)).FullName, "TraderExport.txt")
         Dim eco = OpenTraderSystem()
