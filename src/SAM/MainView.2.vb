@@ -125,13 +125,14 @@ Partial Public Class MainView
 
     Private Sub lsbCommands_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lsbCommands.SelectedIndexChanged
 
-        ' Only a single selection rebuilds the command. Controls are deactivated before the new
-        ' Command and its base text are checked.
+        ' Only a single selection rebuilds the command. The new Command is made before the
+        ' controls are deactivated, so the handlers raised by clearing them check the new one.
         If lsbCommands.SelectedItems.Count = 1 Then
+
+            Me.Command = New Models.Command(lsbCommands.SelectedItem.ToString())
 
             DeactivateCommandControls()
 
-            Me.Command = New Models.Command(lsbCommands.SelectedItem.ToString())
             tbCurrentCommand.Text() = Command.CommandBase
 
             CheckCommandInput()

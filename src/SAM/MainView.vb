@@ -583,8 +583,10 @@ Partial Public Class MainView
         cmbLocation.Enabled = False
         btCommandLocation.Enabled = False
         cmbPlayer.Enabled = False
-        ' SelectedIndex is cleared before Text so that no combo box keeps a selected item behind
-        ' an empty text.
+        ' The number is cleared while both combo boxes are off, so no "choose first" message
+        ' comes up. SelectedIndex is cleared before Text so that no combo box keeps a selected
+        ' item behind an empty text.
+        tbNumber.Text = ""
         cmbZombies.SelectedIndex = -1
         cmbAnimals.SelectedIndex = -1
         cmbLocation.SelectedIndex = -1
@@ -594,7 +596,6 @@ Partial Public Class MainView
         cmbZombies.Text = ""
         cmbLocation.Text = ""
         cmbBoolean.Text = ""
-        tbNumber.Text = ""
         tbCommandCoord.Text = ""
         cmbLocation.Text = ""
         cmbPlayer.Text = ""

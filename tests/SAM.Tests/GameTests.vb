@@ -275,6 +275,28 @@ Public Class GameTests
         Main.CommandsCtrl.ReadCommands()
         Assert.Equal(Kept, Main.CommandsCtrl.List.Select(Function(c) c.CommandFullString))
     End Sub
+
+    ' Choosing another command after a zombie command leaves no zombie or number behind.
+    <Fact>
+    Public Sub CommandChosenAfterAZombieCommandStartsClean()
+        File.WriteAllLines(Main.Config.CommandFilePath, {"#spawnzombie,zombie|number", "#spawnanimal,animal|number"})
+        Main.CommandsCtrl.ReadCommands()
+        Main.tbCurrentCommand.Text = "#setweather,number" : Press(Main.btCommandSave)
+        Dim Zombie = Main.cmbZombies.Items(1), Animal = Main.cmbAnimals.Items(1)
+        Assert.Equal({$"#spawnzombie {Zombie} 2 ", "#setweather 1 ", $"#spawnanimal {Animal} 2 "},
+                     Sent(Sub()
+                              Main.lsbCommands.SelectedItem = "#spawnzombie,zombie|number "
+                              Main.cmbZombies.SelectedItem = Zombie : Main.tbNumber.Text = "2" : Press(Main.btSendCurrentCommand)
+                              Main.lsbCommands.SelectedItem = "#setweather,number "
+                              Assert.False(Main.cmbZombies.Enabled)
+                              Main.tbNumber.Text = "1" : Press(Main.btSendCurrentCommand)
+                              Main.lsbCommands.SelectedItem = "#spawnzombie,zombie|number "
+                              Main.cmbZombies.SelectedItem = Zombie : Main.tbNumber.Text = "3"
+                              Main.lsbCommands.SelectedItem = "#spawnanimal,animal|number "
+                              Assert.Equal({True, False}, {Main.cmbAnimals.Enabled, Main.cmbZombies.Enabled})
+                              Main.cmbAnimals.SelectedItem = Animal : Main.tbNumber.Text = "2" : Press(Main.btSendCurrentCommand)
+                          End Sub))
+    End Sub
 #End Region
 
 #Region "Vehicles, squads, flags"
