@@ -49,9 +49,13 @@ Public Class TraderSystemTests
         Dim file = eco.sXMLPath & "\TraderTest.userxml"
         Dim grid = eco.dgvScumItems
         Try
+            Assert.Equal("8", eco.lblItemsCount.Text)
             eco.tbItemName.Text = "Weapon"
             SaveAs(eco, "TraderTest")
             eco.btReload.PerformClick()
+            ' The main data again, without its new-row line, and no list chosen.
+            Assert.Equal("8", eco.lblItemsCount.Text)
+            Assert.False(eco.btLoad.Enabled OrElse eco.btMergeDataTables.Enabled)
             eco.cmbUserLists.SelectedItem = "TraderTest"
             Assert.True(eco.btLoad.Enabled)
             eco.btLoad.PerformClick()
@@ -64,12 +68,18 @@ Public Class TraderSystemTests
             eco.btMergeDataTables.PerformClick()
             Assert.Equal({"Weapon_AK47", "Weapon_M1911", "Apple"}, Column(eco, "ItemName"))
 
-            ' Typed into the new row and Enter.
+            ' Saved, then typed into the new row and Enter.
+            EconomyManagerTests.Answer(Of QuestionView)(Sub(f) f.btYes.PerformClick())
+            eco.btSave.PerformClick()
             grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells("ItemName")
             grid.BeginEdit(True)
             grid.EditingControl.Text = "Weapon_SVD"
             grid.NotifyCurrentCellDirty(True)
             grid.EndEdit()
+            ' Escape in the new row (under Mono it leaves an empty row, which Save drops).
+            grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells("ItemName")
+            grid.BeginEdit(True)
+            grid.CancelEdit()
             EconomyManagerTests.Answer(Of QuestionView)(Sub(f) f.btYes.PerformClick())
             eco.btSave.PerformClick()
 

@@ -101,6 +101,7 @@ Public Class EcoSystemView
             Me.Top = My.Settings.EcoManagerY
         End If
 
+        dgvScumItems.AllowUserToAddRows = False
 
         'Read mainDatabase
         Try
@@ -121,7 +122,6 @@ Public Class EcoSystemView
         ' changes their behaviour.
         lblCurrentView.Text = GetStr("MainDataView")
         lblCurrentView.ForeColor = Color.Red
-        dgvScumItems.AllowUserToAddRows = False
         FormatDataGridView()
         ChangeDataGridViewCellTypes()
 
@@ -141,7 +141,8 @@ Public Class EcoSystemView
 
     ''' <summary>
     ''' Lists every *.userxml file in the xml folder under its name without the extension. A missing
-    ''' folder leaves the box empty.
+    ''' folder leaves the box empty. Load and Merge are set here, as Mono raises no change event when
+    ''' the box is emptied.
     ''' </summary>
     Private Sub LoadUserLists()
         cmbUserLists.Items.Clear()
@@ -155,6 +156,7 @@ Public Class EcoSystemView
             Next
 
         End If
+        ManageSaveAndMergeControl()
 
     End Sub
 
@@ -653,7 +655,8 @@ Public Class EcoSystemView
 
     Private Sub DeleteEmptyRows()
 
-        For Each row As DataGridViewRow In dgvScumItems.Rows
+        ' Over a copy: Mono's row enumerator throws once a row is removed, .NET's skips the next row.
+        For Each row As DataGridViewRow In dgvScumItems.Rows.Cast(Of DataGridViewRow)().ToList()
 
             'ID-Column=0 EmptyRow
             If Convert.IsDBNull(row.Cells(0).Value) Then
@@ -815,9 +818,8 @@ Public Class EcoSystemView
 
             End If
 
-            UserListIsLoading = False
-
         End If
+        UserListIsLoading = False
 
     End Sub
 
@@ -848,10 +850,10 @@ Public Class EcoSystemView
         FormatDataGridView()
         ChangeDataGridViewCellTypes()
 
-        CalcItemsCount()
-
         dgvScumItems.AllowUserToAddRows = False
         dgvScumItems.AllowUserToDeleteRows = False
+
+        CalcItemsCount()
 
         LoadUserLists()
     End Sub
