@@ -43,52 +43,107 @@ Public Class TraderSystemTests
         End Try
     End Sub
 
+    ' Types each name into the current cell and presses Enter, as a user does from the new-row line on.
+    Private Shared Sub TypeRows(grid As DataGridView, ParamArray names As String())
+        For Each name In names
+            grid.BeginEdit(True)
+            grid.EditingControl.Text = name
+            grid.NotifyCurrentCellDirty(True)
+            Press(grid, Keys.Enter)
+        Next
+    End Sub
+
+    Private Shared Sub Press(grid As DataGridView, key As Keys)
+        GetType(DataGridView).GetMethod("ProcessDialogKey", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(grid, {key})
+    End Sub
+
+    Private Shared Sub Save(eco As EcoSystemView)
+        EconomyManagerTests.Answer(Of QuestionView)(Sub(f) f.btYes.PerformClick())
+        eco.btSave.PerformClick()
+    End Sub
+
+    Private Shared Sub Load(eco As EcoSystemView, name As String)
+        eco.cmbUserLists.SelectedItem = name
+        Assert.True(eco.btLoad.Enabled)
+        eco.btLoad.PerformClick()
+    End Sub
+
+    Private Shared Function Saved(file As String) As DataRow()
+        Dim table As New DataTable("ScumUserItems")
+        table.ReadXml(file)
+        Return table.Rows.Cast(Of DataRow)().ToArray()
+    End Function
+
     <Fact>
-    Public Sub UserListIsSavedChosenLoadedMergedGivenANewRowAndSavedAgain()
+    Public Sub UserListIsSavedChosenLoadedMergedGivenNewRowsAndSavedAgain()
         Dim eco = OpenTraderSystem()
         Dim file = eco.sXMLPath & "\TraderTest.userxml"
+        Dim OneRowFile = eco.sXMLPath & "\TraderOne.userxml"
         Dim grid = eco.dgvScumItems
+        Dim Defaults = {"-1", "-1", "-1", "default", "", "Others", "none", "Trader", "1", "-", "-"}
         Try
             Assert.Equal("8", eco.lblItemsCount.Text)
             eco.tbItemName.Text = "Weapon"
             SaveAs(eco, "TraderTest")
+            ' Loaded again in the same window, then three rows typed one after another.
+            Load(eco, "TraderTest")
+            Assert.Equal("2", eco.lblItemsCount.Text)
+            grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells("ItemName")
+            TypeRows(grid, "Weapon_SVD", "Weapon_MP5", "Weapon_Glock")
+            Save(eco)
+            Assert.Equal({"Weapon_AK47", "Weapon_M1911", "Weapon_SVD", "Weapon_MP5", "Weapon_Glock"}, From r In Saved(file) Select r("ItemName"))
+            For Each row In Saved(file).Skip(2)
+                Assert.Equal(Defaults, row.ItemArray.Skip(1).Select(Function(v) v.ToString()))
+            Next
+
             eco.btReload.PerformClick()
             ' The main data again, without its new-row line, and no list chosen.
             Assert.Equal("8", eco.lblItemsCount.Text)
             Assert.False(eco.btLoad.Enabled OrElse eco.btMergeDataTables.Enabled)
-            eco.cmbUserLists.SelectedItem = "TraderTest"
-            Assert.True(eco.btLoad.Enabled)
-            eco.btLoad.PerformClick()
-            Assert.Equal({"Weapon_AK47", "Weapon_M1911"}, Column(eco, "ItemName"))
+            Load(eco, "TraderTest")
+            Assert.Equal({"Weapon_AK47", "Weapon_M1911", "Weapon_SVD", "Weapon_MP5", "Weapon_Glock"}, Column(eco, "ItemName"))
 
             eco.btReload.PerformClick()
             eco.tbItemName.Text = "Apple"
             eco.cmbUserLists.SelectedItem = "TraderTest"
             Assert.True(eco.btMergeDataTables.Enabled)
             eco.btMergeDataTables.PerformClick()
-            Assert.Equal({"Weapon_AK47", "Weapon_M1911", "Apple"}, Column(eco, "ItemName"))
+            Assert.Equal({"Weapon_AK47", "Weapon_M1911", "Weapon_SVD", "Weapon_MP5", "Weapon_Glock", "Apple"}, Column(eco, "ItemName"))
 
-            ' Saved, then typed into the new row and Enter.
-            EconomyManagerTests.Answer(Of QuestionView)(Sub(f) f.btYes.PerformClick())
-            eco.btSave.PerformClick()
+            ' Saved, then a typed row, and a row started and left with Escape.
+            Save(eco)
             grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells("ItemName")
+            TypeRows(grid, "Weapon_AWM")
             grid.BeginEdit(True)
-            grid.EditingControl.Text = "Weapon_SVD"
-            grid.NotifyCurrentCellDirty(True)
-            grid.EndEdit()
-            ' Escape in the new row (under Mono it leaves an empty row, which Save drops).
-            grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells("ItemName")
-            grid.BeginEdit(True)
-            grid.CancelEdit()
-            EconomyManagerTests.Answer(Of QuestionView)(Sub(f) f.btYes.PerformClick())
-            eco.btSave.PerformClick()
+            grid.EditingControl.Text = "Weapon_"
+            Press(grid, Keys.Escape)
+            Press(grid, Keys.Escape)
+            Save(eco)
+            Dim names = {"Weapon_AK47", "Weapon_M1911", "Weapon_SVD", "Weapon_MP5", "Weapon_Glock", "Apple", "Weapon_AWM"}
+            Assert.Equal(names, From r In Saved(file) Select r("ItemName"))
+            Assert.Equal(Defaults, Saved(file)(6).ItemArray.Skip(1).Select(Function(v) v.ToString()))
 
-            Dim saved As New DataTable("ScumUserItems")
-            saved.ReadXml(file)
-            Assert.Equal({"Weapon_AK47", "Weapon_M1911", "Apple", "Weapon_SVD"}, From r In saved.Rows.Cast(Of DataRow)() Select r("ItemName"))
-            Assert.Equal({"Weapon_SVD", "-1", "-1", "-1", "default", "", "Others", "none", "Trader", "1", "-", "-"}, saved.Rows(3).ItemArray.Select(Function(v) v.ToString()))
+            ' The row typed last stays after Reload and Load, and in the next Save.
+            eco.btReload.PerformClick()
+            Load(eco, "TraderTest")
+            Assert.Equal(names, Column(eco, "ItemName"))
+            Save(eco)
+            Assert.Equal(names, From r In Saved(file) Select r("ItemName"))
+
+            ' A one-row list takes two typed rows.
+            eco.btReload.PerformClick()
+            eco.tbItemName.Text = "Apple"
+            SaveAs(eco, "TraderOne")
+            eco.btReload.PerformClick()
+            Load(eco, "TraderOne")
+            grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells("ItemName")
+            TypeRows(grid, "Weapon_SVD", "Weapon_MP5")
+            Save(eco)
+            Assert.Equal({"Apple", "Weapon_SVD", "Weapon_MP5"}, From r In Saved(OneRowFile) Select r("ItemName"))
+            Assert.Equal(Defaults, Saved(OneRowFile)(2).ItemArray.Skip(1).Select(Function(v) v.ToString()))
         Finally
             IO.File.Delete(file)
+            IO.File.Delete(OneRowFile)
             eco.btOk.PerformClick()
         End Try
     End Sub

@@ -33,6 +33,8 @@ Public Class EcoSystemView
     Public MyParentForm As MainView
     Public VersionNumber As String
     Public Const AppName As String = "App Name"
+    ' Mono's grid marks a row being added in this private field, which .NET's grid lacks.
+    Private ReadOnly MonoNewRowEditing As Reflection.FieldInfo = GetType(DataGridView).GetField("new_row_editing", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
 
 
     ''' <summary>
@@ -749,6 +751,9 @@ Public Class EcoSystemView
                 ' data-bound grid throws.
                 dgvScumItems.DataSource = Nothing
                 dgvScumItems.Rows.Clear()
+                ' Mono keeps the mark through unbinding and would take the last row of this list for
+                ' the row being added.
+                MonoNewRowEditing?.SetValue(dgvScumItems, False)
 
                 ' Lists in the older ten-column layout lack Mark, and eleven-column ones lack
                 ' RequiredFamePoints. Each missing column is appended with a default value and the
@@ -801,6 +806,8 @@ Public Class EcoSystemView
                 btEcoTools.Enabled = True
 
                 DeleteEmptyRows()
+                ' Off for the count, as the new-row line of a list already shown is still on.
+                dgvScumItems.AllowUserToAddRows = False
                 CalcItemsCount()
 
                 ' Enabled only after CalcItemsCount so that the stored count excludes the
@@ -1083,9 +1090,24 @@ Public Class EcoSystemView
     Private Sub dgvScumItems_UserAddedRow(sender As Object, e As DataGridViewRowEventArgs) Handles dgvScumItems.UserAddedRow
         AddRowToUserList()
     End Sub
-    ' Mono's grid cancels a new row left uncommitted when it moves on to the next one.
+    ' Mono's grid cancels a new row left uncommitted when it moves on to the next one, so the row is
+    ' committed here. Quietly: Mono would add a second grid row for the ItemAdded of the commit.
     Private Sub dgvScumItems_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles dgvScumItems.CellEndEdit
-        UserItemBindingSource.EndEdit()
+        If Not Environment.OSVersion.Platform = PlatformID.Unix Then Exit Sub
+        UserItemBindingSource.RaiseListChangedEvents = False
+        Try
+            UserItemBindingSource.EndEdit()
+        Finally
+            UserItemBindingSource.RaiseListChangedEvents = True
+        End Try
+    End Sub
+    ' Entering the new-row line with no row being added makes Mono's grid add a row, which first
+    ' removes that line. Left on it, the current cell would cancel the row or add it twice, so it
+    ' goes one row up first. Nothing is done on .NET, whose grid lacks the field.
+    Private Sub dgvScumItems_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles dgvScumItems.RowEnter
+        If MonoNewRowEditing IsNot Nothing AndAlso e.RowIndex = dgvScumItems.NewRowIndex AndAlso Not CBool(MonoNewRowEditing.GetValue(dgvScumItems)) Then
+            dgvScumItems.CurrentCell = If(e.RowIndex = 0, Nothing, dgvScumItems.Rows(e.RowIndex - 1).Cells(e.ColumnIndex))
+        End If
     End Sub
     Private Sub dgvScumItems_UserDeletedRow(sender As Object, e As DataGridViewRowEventArgs) Handles dgvScumItems.UserDeletedRow
         CalcItemsCount()
