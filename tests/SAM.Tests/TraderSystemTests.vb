@@ -130,17 +130,43 @@ Public Class TraderSystemTests
             Save(eco)
             Assert.Equal(names, From r In Saved(file) Select r("ItemName"))
 
-            ' A one-row list takes two typed rows.
+            ' A one-row list takes two typed rows, with a click on the existing row and an edit there
+            ' between them, then a row left with Escape and one more typed row.
             eco.btReload.PerformClick()
             eco.tbItemName.Text = "Apple"
             SaveAs(eco, "TraderOne")
             eco.btReload.PerformClick()
             Load(eco, "TraderOne")
             grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells("ItemName")
-            TypeRows(grid, "Weapon_SVD", "Weapon_MP5")
+            TypeRows(grid, "Weapon_SVD")
+            grid.CurrentCell = grid.Rows(0).Cells("PriceBuy")
+            TypeRows(grid, "99")
+            grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells("ItemName")
+            TypeRows(grid, "Weapon_MP5")
+            grid.BeginEdit(True)
+            grid.EditingControl.Text = "Weapon_"
+            Press(grid, Keys.Escape)
+            Press(grid, Keys.Escape)
+            TypeRows(grid, "Weapon_AWM")
             Save(eco)
-            Assert.Equal({"Apple", "Weapon_SVD", "Weapon_MP5"}, From r In Saved(OneRowFile) Select r("ItemName"))
-            Assert.Equal(Defaults, Saved(OneRowFile)(2).ItemArray.Skip(1).Select(Function(v) v.ToString()))
+            Assert.Equal({"Apple", "Weapon_SVD", "Weapon_MP5", "Weapon_AWM"}, From r In Saved(OneRowFile) Select r("ItemName"))
+            Assert.Equal("99", Saved(OneRowFile)(0)("PriceBuy"))
+            For Each row In Saved(OneRowFile).Skip(1)
+                Assert.Equal(Defaults, row.ItemArray.Skip(1).Select(Function(v) v.ToString()))
+            Next
+
+            ' A row with an empty name in the file, as Mono's grid saved rows left without a name: Load
+            ' drops it, and a row typed after that is saved.
+            Dim table As New DataTable("ScumUserItems")
+            table.ReadXml(OneRowFile)
+            table.Rows.Add({""}.Concat(Defaults).ToArray())
+            table.WriteXml(OneRowFile, XmlWriteMode.WriteSchema)
+            eco.btReload.PerformClick()
+            Load(eco, "TraderOne")
+            grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells("ItemName")
+            TypeRows(grid, "Weapon_Kar98")
+            Save(eco)
+            Assert.Equal({"Apple", "Weapon_SVD", "Weapon_MP5", "Weapon_AWM", "Weapon_Kar98"}, From r In Saved(OneRowFile) Select r("ItemName"))
         Finally
             IO.File.Delete(file)
             IO.File.Delete(OneRowFile)

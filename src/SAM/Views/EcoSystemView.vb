@@ -660,9 +660,10 @@ Public Class EcoSystemView
         ' Over a copy: Mono's row enumerator throws once a row is removed, .NET's skips the next row.
         For Each row As DataGridViewRow In dgvScumItems.Rows.Cast(Of DataGridViewRow)().ToList()
 
-            'ID-Column=0 EmptyRow
-            If Convert.IsDBNull(row.Cells(0).Value) Then
-                dgvScumItems.Rows.Remove(row)
+            'ID-Column=0 EmptyRow. Mono's grid stores an emptied name as empty text, .NET's as DBNull.
+            If Convert.IsDBNull(row.Cells(0).Value) OrElse (MonoNewRowEditing IsNot Nothing AndAlso Equals(row.Cells(0).Value, "")) Then
+                ' Through the bound item, as .NET's Rows.Remove does; Mono's keeps the item in the list.
+                CType(row.DataBoundItem, DataRowView).Delete()
             End If
 
         Next
@@ -1088,7 +1089,13 @@ Public Class EcoSystemView
     End Sub
     ' Mono raises no RowsAdded for rows of a bound grid, but both raise UserAddedRow.
     Private Sub dgvScumItems_UserAddedRow(sender As Object, e As DataGridViewRowEventArgs) Handles dgvScumItems.UserAddedRow
+        ' Mono: the count is taken from the grid, as a row left with Escape stays counted, and the row
+        ' would get no defaults.
+        If MonoNewRowEditing IsNot Nothing Then lblItemsCount.Text = (dgvScumItems.Rows.Count - 1).ToString
         AddRowToUserList()
+        ' Mono: with the mark cleared, leaving the row commits it. Set, leaving it would cancel it
+        ' and add new rows for each cancel.
+        MonoNewRowEditing?.SetValue(dgvScumItems, False)
     End Sub
     ' Mono's grid cancels a new row left uncommitted when it moves on to the next one, so the row is
     ' committed here. Quietly: Mono would add a second grid row for the ItemAdded of the commit.
@@ -1101,11 +1108,19 @@ Public Class EcoSystemView
             UserItemBindingSource.RaiseListChangedEvents = True
         End Try
     End Sub
-    ' Entering the new-row line with no row being added makes Mono's grid add a row, which first
-    ' removes that line. Left on it, the current cell would cancel the row or add it twice, so it
-    ' goes one row up first. Nothing is done on .NET, whose grid lacks the field.
+    ' Mono only, with no row being added; nothing is done on .NET, whose grid lacks the field.
     Private Sub dgvScumItems_RowEnter(sender As Object, e As DataGridViewCellEventArgs) Handles dgvScumItems.RowEnter
-        If MonoNewRowEditing IsNot Nothing AndAlso e.RowIndex = dgvScumItems.NewRowIndex AndAlso Not CBool(MonoNewRowEditing.GetValue(dgvScumItems)) Then
+        If MonoNewRowEditing Is Nothing OrElse Not dgvScumItems.AllowUserToAddRows OrElse CBool(MonoNewRowEditing.GetValue(dgvScumItems)) Then Exit Sub
+        ' A row committed without a name leaves the view, as the filter shows named rows only, and
+        ' takes Mono's new-row line with it. The line is put back as LoadUserList does.
+        If dgvScumItems.Rows.Count = UserItemBindingSource.Count Then
+            dgvScumItems.AllowUserToAddRows = False
+            CalcItemsCount()
+            dgvScumItems.AllowUserToAddRows = True
+        End If
+        ' Entering the new-row line makes Mono's grid add a row, which first removes that line. Left
+        ' on it, the current cell would cancel the row or add it twice, so it goes one row up first.
+        If e.RowIndex = UserItemBindingSource.Count Then
             dgvScumItems.CurrentCell = If(e.RowIndex = 0, Nothing, dgvScumItems.Rows(e.RowIndex - 1).Cells(e.ColumnIndex))
         End If
     End Sub
