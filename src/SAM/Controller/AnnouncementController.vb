@@ -39,9 +39,10 @@ Namespace SAM.Controller
             Try
                 ' CreateText overwrites an existing file, so saving under an existing name
                 ' replaces its content.
-                Dim sw As StreamWriter = File.CreateText($"{Config.AnnouncementFolder}\{Name}{FileExtension.Announcements}")
-                sw.Write(PrepareValue(Value))
-                sw.Close()
+                Using sw As StreamWriter = File.CreateText($"{Config.AnnouncementFolder}\{Name}{FileExtension.Announcements}")
+                    sw.Write(PrepareValue(Value))
+                    sw.Close()
+                End Using
                 ' The folder is re-read before the event is raised, so handlers see the updated
                 ' List.
                 Me.ReadAnnouncements()
@@ -56,7 +57,7 @@ Namespace SAM.Controller
             ' The global-message prefix is removed before storing. SendAnnouncement adds it back
             ' when it sends, unless the text goes to chat.
             If value.ToLower.Contains(ScumController.cmd.GlobalMessage.ToLower) Then
-                value = value.Replace(ScumController.cmd.GlobalMessage, "")
+                value = Replace(value, ScumController.cmd.GlobalMessage, "", Compare:=CompareMethod.Text)
             End If
 
             value = Tools.RemoveNewLinesAtEndOfString(value)
