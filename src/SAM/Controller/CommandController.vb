@@ -68,6 +68,9 @@ Namespace SAM.Controller
 
             If tmpCommand.IsValid Then
                 Me.List.Add(tmpCommand)
+            Else
+                Tools.SendMsg($"{Tools.GetStr("InvalidCommand")}{Environment.NewLine}{tmpCommand.CommandFullString}")
+                Exit Sub
             End If
 
             ' The command is appended only when the file already exists.
