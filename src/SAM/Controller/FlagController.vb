@@ -43,7 +43,7 @@ Namespace SAM.Controller
                             ' In debug mode every further page reads the same "flags2" list.
                             Dim strFlagCont As String = Tools.GetDebugLists("flags2")
                             If strFlagCont = "flags2" Then
-                                MessageBox.Show("Debugdatei: " & strFlag & " nicht gefunden!")
+                                MessageBox.Show("Debugdatei: " & strFlagCont & " nicht gefunden!")
                                 Return Nothing
                             End If
                             If strFlagCont <> "" Then
@@ -67,11 +67,17 @@ Namespace SAM.Controller
                 If countFlagPages > 1 Then
                     For i = 2 To countFlagPages
                         ' Each later page is requested with the same command and read from the
-                        ' clipboard after a fixed 300 ms wait. Empty clipboard text is not
+                        ' clipboard, which is checked every 300 ms until it holds other text than
+                        ' before or about 1 s has passed. Empty or unchanged clipboard text is not
                         ' appended.
+                        Dim PreviousPage As String = Clipboard.GetText
                         Me.Scum.Send($"{ScumController.cmd.FlagsList}{i.ToString} True", False, True)
-                        Threading.Thread.Sleep(300)
-                        If Clipboard.GetText <> "" Then
+                        Dim waited As Integer = 0
+                        Do
+                            Threading.Thread.Sleep(300)
+                            waited += 300
+                        Loop While Clipboard.GetText = PreviousPage AndAlso waited < 1000
+                        If Clipboard.GetText <> "" AndAlso Clipboard.GetText <> PreviousPage Then
                             FlagListContent &= Environment.NewLine & Clipboard.GetText
                         End If
                     Next
