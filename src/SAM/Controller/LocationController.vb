@@ -47,7 +47,7 @@ Namespace SAM.Controller
             ' The teleport command is removed, so the stored text holds only what follows the
             ' command.
             If Value.ToLower.Contains(ScumController.cmd.Teleport.ToLower) Then
-                Value = Value.Replace(ScumController.cmd.Teleport, "")
+                Value = Replace(Value, ScumController.cmd.Teleport, "", Compare:=CompareMethod.Text)
             End If
             ' Trailing carriage returns are removed from the stored value.
             Value = Value.TrimEnd(Convert.ToChar(13))
