@@ -805,7 +805,7 @@ Partial Public Class MainView
 
             ' This matches the lowercased entry text built for lsbSquads, so the two formats must
             ' stay in step. The closing parenthesis keeps ID 1 from matching "(squadid: 12)".
-            If lsbSquads.SelectedItem.ToString().ToLower.Contains("(squadid: " & element.SquadID & ")") Then
+            If lsbSquads.SelectedItem IsNot Nothing AndAlso lsbSquads.SelectedItem.ToString().ToLower.Contains("(squadid: " & element.SquadID & ")") Then
                 mySquad = element
                 Exit For
             End If
