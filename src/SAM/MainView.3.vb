@@ -168,7 +168,7 @@ Partial Public Class MainView
             lsbVehicles.SelectedItems.Clear()
             lsbVehicles.SelectedItems.Clear()
             LoadVehicles(searchString)
-            tsmiResetSearchVehicle.Tag = "SearchString"
+            tsmiResetSearchVehicle.Tag = searchString
             lblVehicleFilter.ForeColor = Color.Red
             tsmiResetSearchVehicle.Enabled = True
             lblVehicleCount.Text = lsbVehicles.Items.Count.ToString()
@@ -259,10 +259,10 @@ Partial Public Class MainView
 
     Public Sub RemoveVehicleFromList(VehicleID As String)
         For Each item As String In lsbVehicles.Items
-            ' This is a substring match, so the first entry whose text contains the ID is removed.
+            ' The ID parsed from each entry's text must equal the given ID, so only that entry is removed.
             ' Exit For is required because the collection changes during the For Each, and the
             ' loop must not continue.
-            If item.Contains(VehicleID) Then
+            If Tools.GetSteamID(item) = VehicleID Then
                 lsbVehicles.Items.Remove(item)
                 lsbVehicles.Refresh()
                 Exit For
