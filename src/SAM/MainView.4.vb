@@ -45,7 +45,7 @@ Partial Public Class MainView
         Select Case c.Name.ToLower()
             Case cmbLocations.Name.ToLower()
                 If e.KeyCode = Keys.Enter Then TeleportToLocation(cmbLocations.Text, "")
-            Case tbLocationCoord.Name.ToLower(),
+            Case tbLocationName.Name.ToLower(),
                  tbLocationCoord.Name.ToLower()
                 If e.KeyCode = Keys.Enter Then SaveLocation()
             Case tbAnnouncementName.Name.ToLower()
