@@ -63,7 +63,7 @@ Public Class Command
                 Case 3
                     CommandBase = $"{Value.Split(Convert.ToChar(" "))(0)} {Value.Split(Convert.ToChar(" "))(1)}"
                 Case Else
-                    CommandBase = Command
+                    CommandBase = Value
             End Select
 
             ' Falls back to the first word, then to "" when that is not a known command either,
@@ -77,7 +77,7 @@ Public Class Command
         Else
             ' A single word with no comma gets the parameter type "none".
             ParameterType = ParameterTyp.None
-            CommandBase = Command
+            CommandBase = Value
             Parameters.Add(ParameterType)
         End If
     End Sub
