@@ -84,6 +84,7 @@ Public Class LogFile
             Catch ex As Exception
                 Log.WriteLog(ex)
                 Tools.SendMsg(Tools.GetStr("ErrorWritingLog"))
+                Return False
             End Try
             Return True
         End If
