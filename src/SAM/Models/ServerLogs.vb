@@ -132,10 +132,10 @@ Public Class ServerLog
         Dim VictimValue As String = ""
         'Killer
         If LogFileEntry.Contains(" C[KillerLoc : ") Then
-            t(0) = " S:[KillerLoc : "
+            t(0) = " C[KillerLoc : "
             Killervalue = LogFileEntry.Split(t, StringSplitOptions.None)(1).ToString
-        ElseIf Killervalue.Contains(" S[KillerLoc : ") Then
-            t(0) = " S:[KillerLoc : "
+        ElseIf LogFileEntry.Contains(" S[KillerLoc : ") Then
+            t(0) = " S[KillerLoc : "
             Killervalue = LogFileEntry.Split(t, StringSplitOptions.None)(1).ToString
         Else
             t(0) = " S:[KillerLoc : "
