@@ -262,9 +262,10 @@ Namespace SAM.Utils
 
             If My.Computer.Keyboard.CapsLock = True Then
                 Try
-                    ' This sends a Caps Lock key-down, which toggles the lock off. The method
+                    ' This sends a Caps Lock key-down and key-up, which toggles the lock off. The method
                     ' returns True only when this call throws.
                     keybd_event(VK_CAPS_LOCK, VK_CAPS_LOCK, 0, 0)
+                    keybd_event(VK_CAPS_LOCK, VK_CAPS_LOCK, 2, 0)
                     Return False
                 Catch ex As Exception
                     Log.WriteLog(ex)
@@ -293,9 +294,10 @@ Namespace SAM.Utils
             Dim iNextServerTime As Integer
             Dim iNextServerWaitTime As Integer = 0
             For Each sivalue In serverTimes
-                ' Whole hours from the next full hour to this restart hour. Only later hours
-                ' (greater than 0) count.
+                ' Whole hours from the next full hour to this restart hour. Earlier hours
+                ' wrap to the next day; only gaps greater than 0 count.
                 iNextServerTime = Integer.Parse(sivalue) - iNextFullHour
+                If iNextServerTime < 0 Then iNextServerTime += 24
                 If iNextServerTime > 0 Then
                     ' Zero means no later restart hour has been found yet, so the first positive
                     ' gap becomes the starting minimum.
@@ -345,7 +347,11 @@ weiterMachen:
                 Next
             Else
                 If IsInteger(svalue) Then
-                    sServerRestartTimes.Add(svalue)
+                    If svalue = "0" Then
+                        sServerRestartTimes.Add("24")
+                    Else
+                        sServerRestartTimes.Add(svalue)
+                    End If
                 End If
             End If
 
