@@ -684,7 +684,7 @@ Public Class JsonManagerView
                 Next
                 ' With an empty user list the loop above never runs, so the lookup tables are
                 ' reloaded and the row is added here.
-                If UserEcoItems.RowCount = 0 Then
+                If UserDB.SAM_Items.Rows.Count = 0 Then
                     Try
                         UserDB.ReadXml(String.Format("{0}{1}.xml", sXMLPath, UserDB.SAM_MainTags.TableName))
                         UserDB.ReadXml(String.Format("{0}{1}.xml", sXMLPath, UserDB.SAM_Traders.TableName))
@@ -814,51 +814,53 @@ Public Class JsonManagerView
                 FileName = String.Format("{0}\{1}.csv", My.Computer.FileSystem.SpecialDirectories.Desktop, FileName)
 
                 ' Datei mit Headern erstellen
-                Dim sw As New StreamWriter(FileName)
+                Using sw As New StreamWriter(FileName)
 
-                Dim Text As String = ""
+                    Dim Text As String = ""
 
-                ProcessProgressBar.Value = 0
+                    ProcessProgressBar.Value = 0
 
-                If UserEcoItems.Rows.Count > 0 Then
+                    If UserEcoItems.Rows.Count > 0 Then
 
-                    ProcessProgressBar.Maximum = UserEcoItems.Rows.Count
+                        ProcessProgressBar.Maximum = UserEcoItems.Rows.Count
 
-                    Text = String.Format("{0},{1},{2},{3},{4},{5}{6}", ScumController.EcoVariables.ItemName, ScumController.EcoVariables.Price, ScumController.EcoVariables.SellPrice, ScumController.EcoVariables.Multiplicator, ScumController.EcoVariables.CanPurchased, ScumController.EcoVariables.RequiredFamePoints, Environment.NewLine)
+                        Text = String.Format("{0},{1},{2},{3},{4},{5}{6}", ScumController.EcoVariables.ItemName, ScumController.EcoVariables.Price, ScumController.EcoVariables.SellPrice, ScumController.EcoVariables.Multiplicator, ScumController.EcoVariables.CanPurchased, ScumController.EcoVariables.RequiredFamePoints, Environment.NewLine)
 
-                    For Each SamRow As DataGridViewRow In UserEcoItems.Rows
-                        ProcessProgressBar.Value += 1
-                        ProcessProgressBar.Update()
-                        If (cbOnlySelectedRows.Checked And SamRow.Selected) Or Not cbOnlySelectedRows.Checked Then
+                        For Each SamRow As DataGridViewRow In UserEcoItems.Rows
+                            ProcessProgressBar.Value += 1
+                            ProcessProgressBar.Update()
+                            If (cbOnlySelectedRows.Checked And SamRow.Selected) Or Not cbOnlySelectedRows.Checked Then
 
-                            Dim UserItemRow As UserDB.SAM_ItemsRow = DirectCast(DirectCast(bsUserDB(SamRow.Index), DataRowView).Row, UserDB.SAM_ItemsRow)
+                                Dim UserItemRow As UserDB.SAM_ItemsRow = DirectCast(DirectCast(bsUserDB(SamRow.Index), DataRowView).Row, UserDB.SAM_ItemsRow)
 
-                            Text = Text & String.Format("{0},{1},{2},{3},{4},{5}{6}", UserItemRow.ItemName, UserItemRow.PriceBuy, UserItemRow.PriceSell, UserItemRow.Multiplication, UserItemRow.CanPurchased, UserItemRow.RequiredFamePoints, Environment.NewLine)
+                                Text = Text & String.Format("{0},{1},{2},{3},{4},{5}{6}", UserItemRow.ItemName, UserItemRow.PriceBuy, UserItemRow.PriceSell, UserItemRow.Multiplication, UserItemRow.CanPurchased, UserItemRow.RequiredFamePoints, Environment.NewLine)
 
-                        End If
+                            End If
 
-                    Next
+                        Next
 
-                    ' Removes the final line break: Substring drops the LF and Trim drops the CR.
-                    Text = Text.Substring(0, Text.Length - 1).Trim(Convert.ToChar(13))
+                        ' Removes the final line break: Substring drops the LF and Trim drops the CR.
+                        Text = Text.Substring(0, Text.Length - 1).Trim(Convert.ToChar(13))
 
-                    Try
+                        Try
 
-                        sw.Write(Text)
+                            sw.Write(Text)
 
-                    Catch ex As Exception
+                        Catch ex As Exception
 
-                        Log.WriteLog(ex)
+                            Log.WriteLog(ex)
 
-                        Tools.SendMsg(Tools.GetStr("ErrorWritingFile"))
+                            Tools.SendMsg(Tools.GetStr("ErrorWritingFile"))
 
-                    End Try
+                        End Try
 
-                    sw.Close()
+                        sw.Close()
 
-                    Tools.StartProcess(FileName)
+                        Tools.StartProcess(FileName)
 
-                End If
+                    End If
+
+                End Using
 
                 ProcessProgressBar.Value = 0
 
@@ -992,11 +994,10 @@ Public Class JsonManagerView
     End Function
 
     ''' <summary>
-    ''' Builds a yyMMdd_ prefix by cutting fixed positions out of the short date string. This holds
-    ''' only when the current short date has the form dd.MM.yyyy.
+    ''' Builds a yyMMdd_ prefix from today's date, independent of the current short date format.
     ''' </summary>
     Private Function GetToDayPrefix() As String
-        Return String.Format("{0}{1}{2}_", Date.Today.ToShortDateString.Substring(8, 2), Date.Today.ToShortDateString.Substring(3, 2), Date.Today.ToShortDateString.Substring(0, 2))
+        Return Date.Today.ToString("yyMMdd", Globalization.CultureInfo.InvariantCulture) & "_"
     End Function
 
     Private Function IsItemNode() As Boolean
