@@ -563,7 +563,7 @@ Public Class clsData
                 If ScumServerID <> "" And IsNumeric(ScumServerID) Then
                     Dim request As System.Net.HttpWebRequest
 
-                    Dim ApiCall As String = "https://api.battlemetrics.com/servers/" & My.Settings.ServerID
+                    Dim ApiCall As String = "https://api.battlemetrics.com/servers/" & ScumServerID
                     Dim ApiKey As String = ""    'If present in future
                     request = CType(WebRequest.Create(ApiCall), HttpWebRequest)
                     request.Headers.Add("token", ApiKey)
