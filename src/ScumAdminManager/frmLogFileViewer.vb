@@ -240,7 +240,8 @@ Public Class frmLogFileViewer
     Private Function LogFileMatchWithUserDate(value As String) As Boolean
 
         If dtpDateFrom.Checked = False And dtpDateUntil.Checked = True Then
-            Return False
+            Dim untilParts() As String = Split(value, ".")
+            Return CDbl(untilParts(2) & untilParts(1) & untilParts(0)) <= CDbl(dtpDateUntil.Value.ToString("yyyyMMdd", CultureInfo.InvariantCulture))
         End If
 
         Dim selectedDate As Double
@@ -321,6 +322,11 @@ Public Class frmLogFileViewer
     ''' across reloads.
     ''' </summary>
     Private Sub LoadLogFiles()
+
+        If IO.Directory.Exists(tbLogFilePath.Text) = False Then
+            MsgBox(GetStr("FolderNotExist"))
+            Exit Sub
+        End If
 
         tvLogFiles.Nodes.Clear()
         LogFileFolder = New DirectoryInfo(tbLogFilePath.Text)
