@@ -313,7 +313,7 @@ Partial Public Class frmMain
     Private Sub UnMutePlayer(sValue As String)
 
         'extracts the selected player from the log file at first, after this it removes the selected player from the log file (function CheckIfLogEntryExists)
-        If sValue = "" Then Exit Sub
+        If sValue = "" Or InStr(sValue, " | ", CompareMethod.Text) = 0 Then Exit Sub
 
         Dim sPlayerName As String = sValue
         If InStr(sValue, "(", CompareMethod.Text) <> 0 Then sPlayerName = Split(sValue, "(", -1, CompareMethod.Text)(0)
