@@ -27,7 +27,7 @@ Partial Public Class frmMain
 
     Private Sub SetVehicleAlias()
         If lsbVehicles.SelectedItems.Count = 1 Or lsbVehicles.Items.Count = 1 Then
-            Dim sVehicleID As String = Split(lsbVehicles.SelectedItem.ToString(), " | ")(0)
+            Dim sVehicleID As String = Split(If(lsbVehicles.SelectedItem, lsbVehicles.Items(0)).ToString(), " | ")(0)
 
             Dim sAlias As String = GetUserInput(GetStr("InsertVehicleAlias"), "")
             If sAlias <> "" And sVehicleID <> "" Then
@@ -44,7 +44,7 @@ Partial Public Class frmMain
         Dim VehicleInfo As New frmVehicleInfo
 
         If lsbVehicles.SelectedItems.Count = 1 Or lsbVehicles.Items.Count = 1 Then
-            Dim sVehicleID As String = Split(lsbVehicles.SelectedItem.ToString(), " | ")(0)
+            Dim sVehicleID As String = Split(If(lsbVehicles.SelectedItem, lsbVehicles.Items(0)).ToString(), " | ")(0)
             Dim Vehicle As clsData.Vehicle
             For I = 1 To colVehicles.Count
                 Vehicle = colVehicles(I)
@@ -181,14 +181,14 @@ Partial Public Class frmMain
                 End Using
             End Using
             Dim sr As StreamReader = File.OpenText(sZipPath)
-            sCurrentVersion = Replace(sr.ReadLine(), ".", "")
+            sCurrentVersion = sr.ReadLine()
             sr.Close()
 
             If File.Exists(sZipPath) Then
                 File.Delete(sZipPath)
             End If
 
-            CheckNewProgramVersion = sCurrentVersion > Replace(sVersion, ".", "")
+            CheckNewProgramVersion = New Version(Trim(sCurrentVersion)) > New Version(Trim(sVersion))
 
 
         Catch ex As Exception
@@ -250,6 +250,7 @@ Partial Public Class frmMain
         Dim SquadObj As clsData.Squad
         Dim SquadMember As clsData.SquadMember
 
+        If lsbSquads.SelectedItem Is Nothing Then Exit Sub
         SquadObj = colSquads(lsbSquads.SelectedItem.ToString())
 
         lsbSquadMembers.Items.Clear()
@@ -290,8 +291,7 @@ Partial Public Class frmMain
 
         End If
         If Strings.Left(LCase(sCmdToSpaen), 6) = "#spawn" Then
-            If InStr(sCmdToSpaen, " ") <> 0 Then
-                iAmountToSpawn = CInt(Split(sCmdToSpaen, " ")(UBound(Split(sCmdToSpaen, " "))))
+            If InStr(sCmdToSpaen, " ") <> 0 AndAlso Integer.TryParse(Split(sCmdToSpaen, " ")(UBound(Split(sCmdToSpaen, " "))), iAmountToSpawn) Then
                 sCmdToSpaen = Strings.Left(sCmdToSpaen, Len(sCmdToSpaen) - Len(CStr(iAmountToSpawn)) - 1)
 
                 If iAmountToSpawn > 10 Then
@@ -305,6 +305,8 @@ Partial Public Class frmMain
                     SendToScum(sCmdToSpaen & " " & CStr(iAmountToSpawn), False, True)
                 End If
 
+            Else
+                SendToScum(sCmdToSpaen, False, True)
             End If
         Else
             SendToScum(sCmdToSpaen, False, True)
