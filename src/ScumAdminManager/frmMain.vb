@@ -17,56 +17,66 @@ Partial Public Class frmMain
 
         If IO.File.Exists(sTmp) Then
             Dim sFileStream As StreamReader = IO.File.OpenText(sTmp)
+            Try
 
-            Do
-                Dim i As Integer
-                Dim bItemsOverTen As String
-                Dim bProzCount As String
-                Dim sItem As String = sFileStream.ReadLine
-                If LCase(Strings.Left(sItem, 6)) = "#spawn" Then
-                    bItemsOverTen = ""
-                    If sItem <> "" Then
-                        ' Only lines with exactly three space-separated fields get a count; other
-                        ' "#spawn" lines go out unchanged. The third field must be an integer, or
-                        ' CInt throws.
-                        If UBound(Split(sItem, " ")) = 2 Then
+                Do
+                    Dim i As Integer
+                    Dim bItemsOverTen As String
+                    Dim bProzCount As String
+                    Dim sItem As String = sFileStream.ReadLine
+                    If LCase(Strings.Left(sItem, 6)) = "#spawn" Then
+                        bItemsOverTen = ""
+                        If sItem <> "" Then
+                            ' Only lines with exactly three space-separated fields get a count; other
+                            ' "#spawn" lines go out unchanged. The third field must be an integer, or
+                            ' CInt throws.
+                            If UBound(Split(sItem, " ")) = 2 Then
 
-                            i = CInt(Split(sItem, " ")(2))
+                                i = CInt(Split(sItem, " ")(2))
 
-                            bProzCount = Split(sItem, " ")(0) & " " & Split(sItem, " ")(1)
+                                bProzCount = Split(sItem, " ")(0) & " " & Split(sItem, " ")(1)
 
-                            ' Counts above 10 go out as batches of 10 plus one remainder command.
-                            ' For example, 25 gives two "… 10" commands and one "… 5".
-                            If i > 10 Then
+                                ' Counts above 10 go out as batches of 10 plus one remainder command.
+                                ' For example, 25 gives two "… 10" commands and one "… 5".
+                                If i > 10 Then
 
-                                ' The remainder is the digit after the decimal comma of i / 10, so
-                                ' this relies on CStr writing a comma. 30 gives "3" and no
-                                ' remainder.
-                                Dim sTmp2 As String = CStr(i / 10)
-                                If InStr(sTmp2, ",") Then
+                                    ' The remainder is the digit after the decimal comma of i / 10, so
+                                    ' this relies on CStr writing a comma. 30 gives "3" and no
+                                    ' remainder.
+                                    Dim sTmp2 As String = CStr(i / 10)
+                                    If InStr(sTmp2, ",") Then
 
-                                    bItemsOverTen = Split(sTmp2, ",")(1)
-                                    sTmp2 = Split(sTmp2, ",")(0)
+                                        bItemsOverTen = Split(sTmp2, ",")(1)
+                                        sTmp2 = Split(sTmp2, ",")(0)
 
-                                End If
+                                    End If
 
-                                For g = 1 To CInt(sTmp2)
-                                    Clipboard.SetText(bProzCount & " " & "10")
+                                    For g = 1 To CInt(sTmp2)
+                                        Clipboard.SetText(bProzCount & " " & "10")
+
+                                        If SendToScum("", True, False) = False Then
+                                            sFileStream.Close()
+                                            Exit Sub
+                                        End If
+                                    Next
+
+                                    If bItemsOverTen <> "" Then
+                                        Clipboard.SetText(bProzCount & " " & bItemsOverTen)
+
+                                        If SendToScum("", True, False) = False Then
+                                            sFileStream.Close()
+                                            Exit Sub
+                                        End If
+                                    End If
+                                Else
+                                    Clipboard.SetText(sItem)
 
                                     If SendToScum("", True, False) = False Then
                                         sFileStream.Close()
                                         Exit Sub
                                     End If
-                                Next
-
-                                If bItemsOverTen <> "" Then
-                                    Clipboard.SetText(bProzCount & " " & bItemsOverTen)
-
-                                    If SendToScum("", True, False) = False Then
-                                        sFileStream.Close()
-                                        Exit Sub
-                                    End If
                                 End If
+
                             Else
                                 Clipboard.SetText(sItem)
 
@@ -75,20 +85,13 @@ Partial Public Class frmMain
                                     Exit Sub
                                 End If
                             End If
-
-                        Else
-                            Clipboard.SetText(sItem)
-
-                            If SendToScum("", True, False) = False Then
-                                sFileStream.Close()
-                                Exit Sub
-                            End If
                         End If
                     End If
-                End If
 
-            Loop Until sFileStream.EndOfStream = True
-            sFileStream.Close()
+                Loop Until sFileStream.EndOfStream = True
+            Finally
+                sFileStream.Close()
+            End Try
 
             ' Reached only after every line was sent; the early exits skip it.
             SendToScum("", False, False)
@@ -231,7 +234,7 @@ Partial Public Class frmMain
         Dim i2 As Integer = 0
         ' Otherwise the nearest later restart hour is added. For example, at 14:35 with hours 6
         ' and 18 the result is 25 + (18 - 15) * 60 = 205. Hours at or before i are skipped, and if
-        ' none are left i2 stays 0.
+        ' none are left the earliest hour of the next day is used.
         For Each s In hmmmm
             If CInt(s) - i > 0 Then
                 Dim i3 As Integer = CInt(s) - i
@@ -245,6 +248,12 @@ Partial Public Class frmMain
                 End If
             End If
         Next
+
+        If i2 = 0 Then
+            For Each s In hmmmm
+                If i2 = 0 Or CInt(s) - i + 24 < i2 Then i2 = CInt(s) - i + 24
+            Next
+        End If
 
         iMinutes = iMinutes + (i2 * 60)
 
