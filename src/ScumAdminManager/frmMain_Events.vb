@@ -91,7 +91,7 @@ Partial Public Class frmMain
 
     Private Sub btCommandLocation_Click(sender As Object, e As EventArgs) Handles btCommandLocation.Click
         tbCommandCoord.Text = SetYourLocationInLocation()
-        tbCurrentCommand.Text = tbCurrentCommand.Text & " " & tbCommandCoord.Text
+        tbCurrentCommand.Text = lsbCommands.SelectedItem.ToString & " " & tbCommandCoord.Text
         CheckCommandInput()
         ActivateMe()
     End Sub
@@ -122,7 +122,7 @@ Partial Public Class frmMain
         End If
         If cmbAnimals.Enabled And cmbAnimals.Text <> "" Then
             InsertNumberIntoCommand()
-            tbCurrentCommand.Text = lsbCommands.SelectedItem.ToString & "  " & cmbAnimals.Text & " " & tbNumber.Text
+            tbCurrentCommand.Text = lsbCommands.SelectedItem.ToString & " " & cmbAnimals.Text & " " & tbNumber.Text
             btSendCurrentCommand.Enabled = True
         End If
         ' With neither creature list active, the number follows the command directly.
@@ -302,7 +302,7 @@ Partial Public Class frmMain
         ' The carriage return goes first so that the last character dropped next is the closing
         ' parenthesis. In the example above, "42)" becomes "42".
         sSquadName = Replace(sSquadName, vbCr, "")
-        sSquadName = Strings.Left(sSquadName, sSquadName.Length - 1)
+        If InStr(lsbSquads.SelectedItem.ToString, " (SquadID: ") <> 0 Then sSquadName = Strings.Left(sSquadName, sSquadName.Length - 1)
         ResetSquad(CheckSpace(sSquadName))
     End Sub
 
