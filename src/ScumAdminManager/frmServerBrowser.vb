@@ -22,27 +22,31 @@ Public Class frmServerBrowser
         ' 100 servers are returned.
         Dim url As String = "https://api.battlemetrics.com/servers?filter[game]=scum&page[size]=100&filter[search]=" & Uri.EscapeDataString(tbSearchString.Text)
         Dim bearer As String = ""
-        Dim httpReq As System.Net.HttpWebRequest = System.Net.WebRequest.Create(url)
-        httpReq.Headers.Add("token", bearer)
+        Try
+            Dim httpReq As System.Net.HttpWebRequest = System.Net.WebRequest.Create(url)
+            httpReq.Headers.Add("token", bearer)
 
-        Using httpResponse As System.Net.HttpWebResponse = httpReq.GetResponse()
-            Using reader As IO.StreamReader = New IO.StreamReader(httpResponse.GetResponseStream())
-                Dim json As String = reader.ReadToEnd
+            Using httpResponse As System.Net.HttpWebResponse = httpReq.GetResponse()
+                Using reader As IO.StreamReader = New IO.StreamReader(httpResponse.GetResponseStream())
+                    Dim json As String = reader.ReadToEnd
 
-                lsbSearchResult.Items.Clear()
+                    lsbSearchResult.Items.Clear()
 
-                Dim clServer As New clsData.ServerInfos(json)
+                    Dim clServer As New clsData.ServerInfos(json)
 
-                If clServer.ServerList.Count > 0 Then
-                    ' ServerList is read with indexes from 1 to Count.
-                    For i As Integer = 1 To clServer.ServerList.Count
-                        lsbSearchResult.Items.Add(clServer.ServerList.Item(i).ToString)
-                    Next
+                    If clServer.ServerList.Count > 0 Then
+                        ' ServerList is read with indexes from 1 to Count.
+                        For i As Integer = 1 To clServer.ServerList.Count
+                            lsbSearchResult.Items.Add(clServer.ServerList.Item(i).ToString)
+                        Next
 
-                End If
+                    End If
 
+                End Using
             End Using
-        End Using
+        Catch ex As System.Net.WebException
+            MessageBox.Show(Me, ex.Message)
+        End Try
     End Sub
 
     Private Sub tbSearchString_KeyDown(sender As Object, e As KeyEventArgs) Handles tbSearchString.KeyDown
