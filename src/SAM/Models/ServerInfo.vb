@@ -26,7 +26,7 @@ Public Class ServerInfo
         Me.ServerTime = "??:??"
         Try
             If Me.ScumServerID <> "" And Tools.IsInteger(Me.ScumServerID) Then
-                Dim MyUri = My.Settings.BattleMetricsUrl & "servers/" & My.Settings.ServerID
+                Dim MyUri = My.Settings.BattleMetricsUrl & "servers/" & Me.ScumServerID
                 Dim token = ""
                 Dim Request As HttpWebRequest = WebRequest.Create(MyUri)
                 Request.Headers.Add("token", token)
