@@ -202,7 +202,7 @@ Public Class LogFileViewerView
         Me.tvLogFiles.Nodes.Clear()
         ServerLogCtrl.Read(Me.tbLogFilePath.Text, True)
         ' The setting decides here; the check box only writes the setting when toggled.
-        If My.Settings.IncludeSubLogFolder Then GetLogFilderSubFolders(Me.tbLogFilePath.Text)
+        If My.Settings.IncludeSubLogFolder AndAlso Utils.Tools.CheckFolderExist(Me.tbLogFilePath.Text, False) Then GetLogFilderSubFolders(Me.tbLogFilePath.Text)
         Me.GetLogFiles()
     End Sub
 
@@ -618,11 +618,10 @@ Public Class LogFileViewerView
     ''' </summary>
     ''' <returns></returns>
     Private Function LogFileMatchWithUserDate(ByVal value As String) As Boolean
-        ' if dateuntil is checked but from is not, return false
-        If Not Me.dtpDateFrom.Checked And Me.dtpDateUntil.Checked Then Return False
+        ' if dateuntil is checked but from is not, the files up to that day match
+        If Not Me.dtpDateFrom.Checked And Me.dtpDateUntil.Checked Then Return CDate(value) <= CDate(dtpDateUntil.Text)
 
-        ' With only the until date checked nothing matches, as returned above. CDate parses with
-        ' the current culture, so value must be in a form it accepts.
+        ' CDate parses with the current culture, so value must be in a form it accepts.
         Dim CheckValue As Date = CDate(value)
         ' The picker Text in short format has no time of day, so both bounds are midnight; a value
         ' without time matches whole days.
