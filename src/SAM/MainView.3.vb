@@ -275,7 +275,7 @@ Partial Public Class MainView
         Dim aliasName As String
         If lsbVehicles.SelectedItems.Count = 1 Or lsbVehicles.Items.Count = 1 Then
             aliasName = Tools.GetUserInput(Tools.GetStr("InsertVehicleAlias"), "")
-            SetVehicleAlias(lsbVehicles.SelectedItem.ToString(), aliasName)
+            SetVehicleAlias(If(lsbVehicles.SelectedItem, lsbVehicles.Items(0)).ToString(), aliasName)
             LoadVehicles("")
             Return
         End If
