@@ -271,11 +271,11 @@ Public Class AppConfig
             End Using
 
             Dim tmpReader As IO.StreamReader = IO.File.OpenText(TmpFilePath)
-            Dim tmpNewVersion As String = tmpReader.ReadLine().Replace(".", "")
+            Dim tmpNewVersion As String = tmpReader.ReadLine()
             tmpReader.Close()
             If IO.File.Exists(TmpFilePath) Then IO.File.Delete(TmpFilePath)
 
-            If (tmpNewVersion > AppVersion.Replace(".", "")) Then
+            If New Version(tmpNewVersion.Trim()) > New Version(AppVersion) Then
                 Return True
             Else
                 If ShowMessage Then
