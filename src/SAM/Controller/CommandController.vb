@@ -76,11 +76,12 @@ Namespace SAM.Controller
             ' The command is appended only when the file already exists.
             If Tools.CheckFileExist(Config.CommandFilePath, False) Then
                 Try
-                    Dim sw As StreamWriter = File.AppendText(Config.CommandFilePath)
-                    ' The newline goes before the entry, so the new command starts on its own line
-                    ' even if the file has no trailing newline.
-                    sw.Write(Environment.NewLine & tmpCommand.CommandFullString)
-                    sw.Close()
+                    Using sw As StreamWriter = File.AppendText(Config.CommandFilePath)
+                        ' The newline goes before the entry, so the new command starts on its own line
+                        ' even if the file has no trailing newline.
+                        sw.Write(Environment.NewLine & tmpCommand.CommandFullString)
+                        sw.Close()
+                    End Using
                     ' Re-reading rebuilds List from the file and replaces the entry added above.
                     Me.ReadCommands()
                     RaiseEvent CommandsChanged()

@@ -32,9 +32,10 @@ Namespace SAM.Controller
             Try
                 ' CreateText overwrites an existing file, so saving under an existing name
                 ' replaces that location.
-                Dim sw As StreamWriter = File.CreateText(Config.LocationFolder & "\" & Name & FileExtension.Locations)
-                sw.Write(PrepareValue(Value))
-                sw.Close()
+                Using sw As StreamWriter = File.CreateText(Config.LocationFolder & "\" & Name & FileExtension.Locations)
+                    sw.Write(PrepareValue(Value))
+                    sw.Close()
+                End Using
                 Me.ReadLocations()
                 RaiseEvent LocationsChanged()
             Catch ex As Exception

@@ -42,9 +42,10 @@ Namespace SAM.Controller
             Try
                 ' CreateText overwrites an existing package of the same name without asking.
                 Dim FILE_NAME As String = Config.PackageFolder & "\" & Name & FileExtension.Packages
-                Dim objWriter As IO.StreamWriter = IO.File.CreateText(FILE_NAME)
-                objWriter.WriteLine(Value)
-                objWriter.Close()
+                Using objWriter As IO.StreamWriter = IO.File.CreateText(FILE_NAME)
+                    objWriter.WriteLine(Value)
+                    objWriter.Close()
+                End Using
                 ' Re-read before raising the event so handlers already see the new List.
                 ReadPackages()
                 RaiseEvent PackagesChanged()

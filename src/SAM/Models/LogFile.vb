@@ -76,10 +76,10 @@ Public Class LogFile
         Else
             Dim tmpEntry As String = Entry & " (" & ResponsibleAction & " on " & Date.Today.ToShortDateString & ")"
             Try
-                Dim LogFileWriter As IO.StreamWriter
-                LogFileWriter = IO.File.AppendText(Path)
-                LogFileWriter.WriteLine(tmpEntry)
-                LogFileWriter.Close()
+                Using LogFileWriter As IO.StreamWriter = IO.File.AppendText(Path)
+                    LogFileWriter.WriteLine(tmpEntry)
+                    LogFileWriter.Close()
+                End Using
                 LogEntries.Add(tmpEntry)
             Catch ex As Exception
                 Log.WriteLog(ex)
