@@ -108,6 +108,11 @@ Public Class GameTests
         Dim Lines = Sent(Sub() Press(Main.btServerRestartWarning, Main.btChatRestartWarning))
         Assert.Equal({"#announce"}.Concat(Warning), Minutes(Lines(0)))
         Assert.Equal(Warning, Minutes(Lines(1)))
+        ' The only restart hour has just passed, so the next restart is tomorrow.
+        My.Settings.ServerRestartTime = Date.Now.Hour.ToString()
+        Dim Wait = Sent(Sub() Press(Main.btChatRestartWarning))(0).Split(" "c).Single(Function(w) Tools.IsInteger(w))
+        My.Settings.ServerRestartTime = ""
+        Assert.InRange(CInt(Wait), 23 * 60, 24 * 60)
     End Sub
 
     <Fact>
@@ -258,9 +263,9 @@ Public Class GameTests
     Public Sub CommandsAreSavedDeletedAndSentTwice()
         File.WriteAllLines(Main.Config.CommandFilePath, {"#setweather,number", "#teleport,location", "#spawnanimal,animal|number", "#settime 12", "#MapTeleport"})
         Main.CommandsCtrl.ReadCommands()
-        Assert.Equal({"#setweather 2 ", "#setweather 3 "},
+        Assert.Equal({"#setweather 2 ", "#setweather 3 ", "MSG: Invalid command:" & Environment.NewLine & "#nosuchcommand"},
                      Sent(Sub()
-                              For Each Line In {"#spawnzombie,zombie|number", "#showflaginfo true"}
+                              For Each Line In {"#spawnzombie,zombie|number", "#showflaginfo true", "#nosuchcommand"}
                                   Main.tbCurrentCommand.Text = Line : Press(Main.btCommandSave)
                               Next
                               For Each Line In {"#settime 12 ", "#teleport,location ", "#spawnanimal,animal|number "}
