@@ -216,7 +216,7 @@ Partial Public Class frmMain
     Private Sub SendServerRestartWarning(Optional bInChat As Boolean = False)
         Dim sTmp As String
         Dim iMinutes As Integer
-        Dim hmmmm As Collection = GetServerTimes()
+        Dim ServerTimes As Collection = GetServerTimes()
 
         ' Minute and hour are read by character position from Now's text (minutes at 15, hour at
         ' 12), which assumes a layout like "dd.MM.yyyy HH:mm:ss".
@@ -225,7 +225,7 @@ Partial Public Class frmMain
         ' i is the next full hour. A restart at 0 is stored as 24 so it matches at 23:xx.
         Dim i = CInt(Mid(Now.ToString, 12, 2)) + 1
 
-        For Each s In hmmmm
+        For Each s In ServerTimes
             ' If the next full hour is a restart hour, the minutes up to it are the whole answer.
             If CDbl(s.ToString) = i Then
                 GoTo hopp
@@ -235,7 +235,7 @@ Partial Public Class frmMain
         ' Otherwise the nearest later restart hour is added. For example, at 14:35 with hours 6
         ' and 18 the result is 25 + (18 - 15) * 60 = 205. Hours at or before i are skipped, and if
         ' none are left the earliest hour of the next day is used.
-        For Each s In hmmmm
+        For Each s In ServerTimes
             If CInt(s) - i > 0 Then
                 Dim i3 As Integer = CInt(s) - i
 
@@ -250,7 +250,7 @@ Partial Public Class frmMain
         Next
 
         If i2 = 0 Then
-            For Each s In hmmmm
+            For Each s In ServerTimes
                 If i2 = 0 Or CInt(s) - i + 24 < i2 Then i2 = CInt(s) - i + 24
             Next
         End If

@@ -652,7 +652,7 @@ Public Class JsonManagerView
 
             If item.ItemName = MainItem.ItemName Then
 
-                For Each sammmm As UserDB.SAM_ItemsRow In UserDB.SAM_Items.Rows
+                For Each UserItem As UserDB.SAM_ItemsRow In UserDB.SAM_Items.Rows
 
                     ' An existing user row is found by master ID first, then by name. A row with
                     ' the same name but another ID is therefore updated, not added twice.
