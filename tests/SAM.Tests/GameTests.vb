@@ -33,7 +33,7 @@ Public Class ScumClientFixture
     End Sub
 End Class
 
-' The command jobs of the main window (see JOBS.md), each run as the user starts it against the stand-in.
+' The command jobs of the main window, each run as the user starts it against the stand-in.
 <Collection("UI")>
 Public Class GameTests
     Implements IClassFixture(Of ScumClientFixture)
