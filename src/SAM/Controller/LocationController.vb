@@ -32,9 +32,10 @@ Namespace SAM.Controller
             Try
                 ' CreateText overwrites an existing file, so saving under an existing name
                 ' replaces that location.
-                Dim sw As StreamWriter = File.CreateText(Config.LocationFolder & "\" & Name & FileExtension.Locations)
-                sw.Write(PrepareValue(Value))
-                sw.Close()
+                Using sw As StreamWriter = File.CreateText(Config.LocationFolder & "\" & Name & FileExtension.Locations)
+                    sw.Write(PrepareValue(Value))
+                    sw.Close()
+                End Using
                 Me.ReadLocations()
                 RaiseEvent LocationsChanged()
             Catch ex As Exception
@@ -47,7 +48,7 @@ Namespace SAM.Controller
             ' The teleport command is removed, so the stored text holds only what follows the
             ' command.
             If Value.ToLower.Contains(ScumController.cmd.Teleport.ToLower) Then
-                Value = Value.Replace(ScumController.cmd.Teleport, "")
+                Value = Replace(Value, ScumController.cmd.Teleport, "", Compare:=CompareMethod.Text)
             End If
             ' Trailing carriage returns are removed from the stored value.
             Value = Value.TrimEnd(Convert.ToChar(13))
