@@ -239,11 +239,6 @@ Public Class frmLogFileViewer
     ''' </summary>
     Private Function LogFileMatchWithUserDate(value As String) As Boolean
 
-        If dtpDateFrom.Checked = False And dtpDateUntil.Checked = True Then
-            Dim untilParts() As String = Split(value, ".")
-            Return CDbl(untilParts(2) & untilParts(1) & untilParts(0)) <= CDbl(dtpDateUntil.Value.ToString("yyyyMMdd", CultureInfo.InvariantCulture))
-        End If
-
         Dim selectedDate As Double
         Dim dateParts() As String = Split(value, ".")
         selectedDate = CDbl(dateParts(2) & dateParts(1) & dateParts(0))
@@ -265,6 +260,8 @@ Public Class frmLogFileViewer
             Return True
         ElseIf dtpDateFrom.Checked Then
             Return selectedDate >= DateFrom
+        ElseIf dtpDateUntil.Checked Then
+            Return selectedDate <= DateUntil
 
         End If
 

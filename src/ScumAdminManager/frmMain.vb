@@ -233,11 +233,11 @@ Partial Public Class frmMain
         Next
         Dim i2 As Integer = 0
         ' Otherwise the nearest later restart hour is added. For example, at 14:35 with hours 6
-        ' and 18 the result is 25 + (18 - 15) * 60 = 205. Hours at or before i are skipped, and if
-        ' none are left the earliest hour of the next day is used.
+        ' and 18 the result is 25 + (18 - 15) * 60 = 205. Hours before i wrap to the next day.
         For Each s In ServerTimes
-            If CInt(s) - i > 0 Then
-                Dim i3 As Integer = CInt(s) - i
+            Dim i3 As Integer = CInt(s) - i
+            If i3 < 0 Then i3 += 24
+            If i3 > 0 Then
 
                 If i2 = 0 Then
                     i2 = i3
@@ -248,12 +248,6 @@ Partial Public Class frmMain
                 End If
             End If
         Next
-
-        If i2 = 0 Then
-            For Each s In ServerTimes
-                If i2 = 0 Or CInt(s) - i + 24 < i2 Then i2 = CInt(s) - i + 24
-            Next
-        End If
 
         iMinutes = iMinutes + (i2 * 60)
 
