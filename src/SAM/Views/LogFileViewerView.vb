@@ -34,6 +34,9 @@ Public Class LogFileViewerView
     ''' </summary>
     Public UserList As New List(Of Object)
     Public UserListContentLoaded As Boolean = False
+    ' True while the loop of Search or GetUserList runs; its DoEvents lets other clicks in, and
+    ' Search, GetUserList and LoadLogFiles do nothing until the loop ends.
+    Private LoopIsRunning As Boolean = False
 
     ' get mouse movement to move the form
     Protected Overrides Sub WndProc(ByRef m As Message)
@@ -134,11 +137,13 @@ Public Class LogFileViewerView
                 Dim msgbox As MsgBoxView = New MsgBoxView(Utils.Tools.GetStr("WrongDateInput"))
             Else
                 'continue whith searching
-                If SrvLogs IsNot Nothing Then
+                If SrvLogs IsNot Nothing AndAlso Not LoopIsRunning Then
                     Dim mainSearchNode As TreeNode
                     ' A root whose text before "(" equals this label is reused with its counter
-                    ' stripped, and the new count is appended after the loop.
+                    ' stripped and its old results cleared, and the new count is appended after
+                    ' the loop.
                     mainSearchNode = GetSearchNode(Utils.Tools.GetStr("SearchNode") & " " & tbLogFileSearchText.Text)
+                    mainSearchNode.Nodes.Clear()
 
                     ' These assign the form fields TypeNode and DateNode; GetLogFiles uses
                     ' same-named locals instead.
@@ -146,13 +151,15 @@ Public Class LogFileViewerView
                     DateNode = mainSearchNode.Nodes.Add(Utils.Tools.GetStr("DateNode"))
 
                     Dim TreeNodeCounter As Integer = 0
+                    LoopIsRunning = True
                     For Each ServerLog As ServerLog In SrvLogs.List
                         ' Maximum is the list count set in GetLogFiles and Value goes back to 0 at
                         ' the end; stepping past Maximum makes ProgressBar throw.
                         Me.ProcessProgressBar.Value += 1
                         Me.ProcessProgressBar.Update()
                         ' DoEvents keeps the form painting during the reads, but it also lets
-                        ' other clicks run in the middle of this loop.
+                        ' other clicks run in the middle of this loop; LoopIsRunning turns them
+                        ' away.
                         Application.DoEvents()
 
                         ' Each file is read whole as UTF-16 before the type and date filters run,
@@ -185,6 +192,7 @@ Public Class LogFileViewerView
                             TreeNodeCounter += 1
                         End If
                     Next
+                    LoopIsRunning = False
                     mainSearchNode.Text &= "(" & TreeNodeCounter & ")"
                     Me.ProcessProgressBar.Value = 0
 
@@ -198,6 +206,7 @@ Public Class LogFileViewerView
     ''' Here all the log folders get created 
     ''' </summary>
     Private Sub LoadLogFiles()
+        If LoopIsRunning Then Exit Sub
         ' Clearing removes every root, including search and Players nodes.
         Me.tvLogFiles.Nodes.Clear()
         ServerLogCtrl.Read(Me.tbLogFilePath.Text, True)
@@ -501,7 +510,7 @@ Public Class LogFileViewerView
     End Sub
 
     Private Sub GetUserList()
-        If Utils.Tools.CheckFolderExist(Me.tbLogFilePath.Text, False) Then
+        If Utils.Tools.CheckFolderExist(Me.tbLogFilePath.Text, False) AndAlso SrvLogs IsNot Nothing AndAlso Not LoopIsRunning Then
             Me.UserList.Clear()
 
             ' UserList will be filled from every "Login" Log Files
@@ -515,9 +524,10 @@ Public Class LogFileViewerView
             ' going through line by line and looking for steam-id
             ' also there is a check if the filename   '"UnrealVersion"_"DateTime.LogTypeParam"'
             ' match the user selected date range.
+            LoopIsRunning = True
             For Each LogEntry In SrvLogs.List
-                ' SrvLogs must already be filled by GetLogFiles; the bar steps once per file,
-                ' login or not.
+                ' SrvLogs is filled by GetLogFiles, so nothing is listed before log files are
+                ' loaded; the bar steps once per file, login or not.
                 Me.ProcessProgressBar.Value += 1
                 Me.ProcessProgressBar.Update()
                 Application.DoEvents()
@@ -554,6 +564,7 @@ Public Class LogFileViewerView
                     file.Close()
                 End If
             Next
+            LoopIsRunning = False
 
 
             Dim UserListTreeviewItem As TreeNode = tvLogFiles.Nodes.Add(Utils.Tools.GetStr("Players"))
