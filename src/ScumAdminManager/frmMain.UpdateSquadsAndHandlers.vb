@@ -110,7 +110,7 @@ Partial Public Class frmMain
 
     Private Sub StartUpdate()
         Try
-            Dim request As WebRequest = WebRequest.Create("http://updates.example/SAM/Setup_ScumAdminManager.exe")
+            Dim request As WebRequest = WebRequest.Create("https://updates.example/SAM/Setup_ScumAdminManager.exe")
             request.Method = "GET"
 
             Dim sZipPath As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\temp\Setup_ScumAdminManager.exe"
