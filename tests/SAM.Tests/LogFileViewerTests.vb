@@ -32,9 +32,18 @@ Public Class LogFileViewerTests
         Viewer.btLogSearch.PerformClick()
         Application.DoEvents()
         Dim Found = Viewer.tvLogFiles.Nodes.Cast(Of TreeNode)().Single(Function(n) n.Text.Contains("Bert"))
+        ' The login hit, viewed, offers its line's login location to teleport to.
+        Dim Hit = Found.Nodes.Cast(Of TreeNode)().SelectMany(Function(g) g.Nodes.Cast(Of TreeNode)()).Single(Function(n) n.Text = "login").Nodes(0).Nodes(0)
+        Viewer.tvLogFiles.SelectedNode = Hit
+        GetType(TreeView).GetMethod("OnNodeMouseDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).
+            Invoke(Viewer.tvLogFiles, {New TreeNodeMouseClickEventArgs(Hit, MouseButtons.Left, 2, 0, 0)})
+        Viewer.lvLogFileContent.Focus()
+        Viewer.lvLogFileContent.Items(0).Selected = True
+        Dim Locations = Viewer.tsmiTeleportToLFV.DropDownItems.Count
         Viewer.btClose.PerformClick()
         Directory.Delete(Folder, True)
         Assert.EndsWith("Bert(2)", Found.Text)
         Assert.Equal(2, Found.Nodes.Count)
+        Assert.Equal(1, Locations)
     End Sub
 End Class

@@ -791,9 +791,8 @@ Public Class LogFileViewerView
         ' read value coordinates
 
         For Each ServerLog As ServerLog In Me.SrvLogs.List
-            ' Matches the exact node text; a node renamed with a "(n)" counter no longer matches
-            ' and gets no coordinates.
-            If ServerLog.Name = SelectedNode Then
+            ' Matches the node text without the "(n)" counter that a viewed search hit gets.
+            If ServerLog.Name = Me.CleanUpNodeName(SelectedNode) Then
                 Select Case ServerLog.LogType
                     Case ScumController.ServerLogFileType.Login,
                      ScumController.ServerLogFileType.Kill,
